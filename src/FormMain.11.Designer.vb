@@ -1,0 +1,57 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItemDraw As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemEditText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemEStext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemHowto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemLine As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemOpenText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemPrintSettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemReadme As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemSeiyaText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemSquare As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemSWtext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemUndo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolStripSeparatorEdit1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolStripSeparatorEdit2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolStripSeparatorFile1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparatorFile2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolStripSeparatorFile3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolStripSeparatorHelp1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripTabDoc As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripTabText As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripTabWeb As System.Windows.Forms.ToolStrip
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxMessierNum As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMessierName As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMesseir As System.Windows.Forms.CheckBox
+    Friend WithEvents NumericUpDownSizeMessierName As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxFontMessierName As System.Windows.Forms.ComboBox
+    Friend WithEvents NumericUpDownSizeMessierNum As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxFontMessierNum As System.Windows.Forms.ComboBox
+    Friend WithEvents NumericUpDownWidthMessier As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxMessierMinTokyuShow As System.Windows.Forms.CheckBox
+End Class

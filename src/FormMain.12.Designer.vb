@@ -1,0 +1,56 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabPageTongari As System.Windows.Forms.TabPage
+    Friend WithEvents PanelLocation As System.Windows.Forms.Panel
+    Friend WithEvents LabelZoom As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents TrackBarZoom As System.Windows.Forms.TrackBar
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents LabelUserText As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxTongariboshi As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxCometTailL As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBoxColorByBV As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents RadioButtonMWay2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonMWay1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxMWay As System.Windows.Forms.GroupBox
+    Friend WithEvents ProgressBarReadMWay As System.Windows.Forms.ProgressBar
+    Friend WithEvents CheckBoxWakuseFill As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox26 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxFontHRNum As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBoxHRNumColorKose As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxKoseShineShow As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWakuseMarkShow As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWakuseRealShow As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWakuseRealColor As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemComet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemMountains As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CheckBoxSunShineShow As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonDraw As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxCometFill As System.Windows.Forms.CheckBox
+    Friend WithEvents UsrOdCombo1 As tongari.UsrOdCombo
+    Friend WithEvents UsrConColorSeiya As tongari.UsrConColor
+    Friend WithEvents UsrConColorWaku As tongari.UsrConColor
+    Friend WithEvents UsrConColorHakume As tongari.UsrConColor
+    Friend WithEvents UsrConColorChuko As tongari.UsrConColor
+    Friend WithEvents UsrConColorAmanogawa As tongari.UsrConColor
+    Friend WithEvents UsrConColorKose As tongari.UsrConColor
+    Friend WithEvents UsrConColorNeptune As tongari.UsrConColor
+    Friend WithEvents UsrConColorSaturnLine As tongari.UsrConColor
+    Friend WithEvents UsrConColorSaturn As tongari.UsrConColor
+    Friend WithEvents UsrConColorUranus As tongari.UsrConColor
+    Friend WithEvents UsrConColorJupiterLIne As tongari.UsrConColor
+    Friend WithEvents UsrConColorJupiter As tongari.UsrConColor
+    Friend WithEvents UsrConColorMars As tongari.UsrConColor
+End Class

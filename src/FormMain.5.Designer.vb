@@ -1,0 +1,55 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonResetOrbital As System.Windows.Forms.Button
+    Friend WithEvents ButtonSetOrbital As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxAmanogawa As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxBlackWhite As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxCeres As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxChuko As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxComet As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxGetsure As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxHoui As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxHRnum As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxJupiter As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxKeshiki As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxKeshikiFill As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxKisetsu As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxKisetsumei As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxKodo As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxKogai As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxKose As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxKoseFill As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxKosemei As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMars As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMercury As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMg As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMoon As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMoonFill As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMoonFillKage As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMoonKage As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxNeptune As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxPluto As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxRyusegun As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxRyusegunKyokudai As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxRyusegunmei As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSaturn As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza7 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza8 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza9 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza10 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza11 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza12 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza13 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza14 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza15 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza16 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza17 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeiza18 As System.Windows.Forms.CheckBox
+End Class

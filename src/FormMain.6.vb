@@ -1,0 +1,9 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.Math
+
+Partial Public Class FormMain
+    Inherits System.Windows.Forms.Form
+
+End Class

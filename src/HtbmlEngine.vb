@@ -1,0 +1,65 @@
+Imports System.Text.RegularExpressions
+
+Public Class HtbmlEngine
+    Public Function getHtbml(ByVal htbml As String) As String()
+        ' Results start at index 1 and end at the first Nothing entry. Callers, including the
+        ' recursive call below, read them that way.
+        Dim htbmls(1000) As String, htbmlchilds(1000) As String
+        Dim iLine As Integer, iLink As Integer
+        Dim strLine As String, strLink As String, strCol As String
+        Dim strValue As String, strContent As String, strHtbmlPattern As String
+
+        ' Elementの開始タグと終了タグにより要素をマッチング
+        ' 開始タグの部分（<(?<要素名>\S+)(?<属性>\s+\S+\s*=\s*(\S+|"[^"]*"))*\s*>)
+        ' 終了タグの部分（</(?<要素名>\S+)\s*>）
+        Dim startTag As String = "<\s*(?<1>[^\s<>/]*)(?:\s+(?<2>[^\s<>][^<>]*[^\s<>])|\s*)" ' 開始タグ
+
+        ' Group 4 is the text and group 3 is the nested markup. The closing tag must repeat the
+        ' element name through \1.
+        Dim Contents As String = "\s*>\s*(?:(?<4>[^<>]*\S)|(?<4>[^<>]*)(?<3><.*>)[^<>]*)\s*</\s*\1\s*>" ' 終了タグ
+        Dim nocontents As String = "\s*/>" ' 空要素
+        strHtbmlPattern = startTag & "(?:" & Contents & "|" & nocontents & ")"
+        ' 正規表現RegexOptions.IgnoreCaseオプション: 大文字と小文字を無視するように指定
+        ' 正規表現のコンパイル: 正規表現のコンパイル最適化
+        Dim r1 As New Regex(strHtbmlPattern, RegexOptions.IgnoreCase Or RegexOptions.Compiled)
+
+        ' HTML要素の属性と値を抽出するための正規表現
+        ' （(?<属性>\S+)\s*=\s*("(?<値>\S+)"|(?<2>\S+))）
+        Dim r2 As New Regex("(?<1>\S+)\s*=\s*(?:""(?<2>[^""]*)""|(?<2>\S+))", RegexOptions.IgnoreCase Or RegexOptions.Compiled)
+
+        Dim m1 As Match = r1.Match(htbml)
+        While m1.Success
+            strLink = m1.Groups(1).Value ' 要素名
+            Dim m2 As Match = r2.Match(m1.Groups(2).Value) ' 属性と値検索のための、要素の開始タグ内容
+            strValue = m1.Groups(4).Value ' 内容
+
+            strContent = m1.Groups(3).Value  ' 子要素検索のための要素の内容
+            While m2.Success
+                iLink = iLink + 1
+                strCol = m2.Groups(1).Value  ' 属性名
+                strLine = m2.Groups(2).Value ' 値
+                htbmls(iLink) = strLink & ";" & strCol & ";" & strLine
+                m2 = m2.NextMatch()
+            End While
+            iLink = iLink + 1
+            htbmls(iLink) = strLink & ";" & "value" & ";" & strValue
+
+            ' An empty group 3 also equals Nothing, so only elements that contain child markup
+            ' recurse.
+            If strContent <> Nothing Then
+                htbmlchilds = getHtbml(strContent)
+                iLine = 1
+                Do While htbmlchilds(iLine) <> Nothing
+                    iLink = iLink + 1
+                    ' Each child entry gets the parent name in front, giving
+                    ' "parent;child;attribute;value".
+                    htbmls(iLink) = strLink & ";" & htbmlchilds(iLine)
+                    iLine = iLine + 1
+                Loop
+            End If
+            m1 = m1.NextMatch()
+        End While
+
+        Return htbmls
+    End Function
+End Class
