@@ -549,7 +549,7 @@ Public Class Comet
             itr__myPen.Width = 1
 
             Try
-                Dim sun As System.Drawing.PointF = mySun.kodo
+                Dim sun As Double = mySun.kodo
 
                 Dim e As EC
                 Dim p As EC

@@ -464,14 +464,14 @@ Partial Public Class FormMain
         Dim nKen As Integer
         Dim nShi As Integer
 
-        ' get_shi takes a 1-based prefecture number, while the combo index is 0-based.
+        ' shi takes a 1-based prefecture number, while the combo index is 0-based.
         nKen = ComboBoxKen.SelectedIndex + 1
         ' Element 0 holds the town count as text, and the towns are at 1 up to that count. For
         ' example, "12" fills twelve items.
-        nShi = CInt(Val(myLocations.get_shi(nKen, 0)))
+        nShi = CInt(Val(myLocations.shi(nKen, 0)))
         ComboBoxShi.Items.Clear()
         For i = 1 To nShi
-            ComboBoxShi.Items.Add(myLocations.get_shi(nKen, i))
+            ComboBoxShi.Items.Add(myLocations.shi(nKen, i))
         Next
         ' Setting SelectedIndex to 0 throws on an empty list, so every prefecture needs at least
         ' one town.

@@ -1,0 +1,8 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart6()
+    End Sub
+
+End Class
