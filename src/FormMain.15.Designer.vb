@@ -237,7 +237,6 @@ Partial Class FormMain
         Me.NumericUpDownFontSizeOnBar.Name = "NumericUpDownFontSizeOnBar"
         Me.NumericUpDownFontSizeOnBar.Size = New System.Drawing.Size(40, 19)
         Me.NumericUpDownFontSizeOnBar.TabIndex = 44
-        Me.NumericUpDownFontSizeOnBar.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'NumericUpDownLineWidthOnBar
         '
@@ -247,7 +246,6 @@ Partial Class FormMain
         Me.NumericUpDownLineWidthOnBar.Name = "NumericUpDownLineWidthOnBar"
         Me.NumericUpDownLineWidthOnBar.Size = New System.Drawing.Size(40, 19)
         Me.NumericUpDownLineWidthOnBar.TabIndex = 46
-        Me.NumericUpDownLineWidthOnBar.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NumericUpDownLineWidthOnBar.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'StatusStrip1
