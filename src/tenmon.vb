@@ -157,7 +157,7 @@ Public Class Tenmon
 
     Public Function T(ByVal gregorianDayJST As Date) As Double
         Dim rikigakuJi As Double = Me.rikigakuJi(gregorianDayJST)
-        Return (julianDay(gregorianDayJST) - 2451545.0) / 36525 + rikigakuJi / (365.25 * 24)
+        Return (julianDay(gregorianDayJST) - 2451545.0) / 36525 + rikigakuJi / (36525 * 24)
     End Function
 
     Public Function jikakuDo(ByVal gregorianDayJST As Date, ByVal tokeiDo As Double, ByVal sekikeiJi As Double) As Double
