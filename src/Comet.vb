@@ -93,9 +93,9 @@ Public Class Comet
         Dim myGdayJST As Date = gDayJst
 
         Dim te As Double
-        ' Only the hour is used; minutes and seconds are dropped. te is Julian centuries from JD
+        ' Japan time less 9 hours; only the hour is used. te is Julian centuries from JD
         ' 2451545.
-        te = (julianDayTime(myGdayJST.Year, myGdayJST.Month, myGdayJST.Day + (myGdayJST.Hour / 24)) - 2451545) / 36525 'jde2000からの何センチ目か
+        te = (julianDayTime(myGdayJST.Year, myGdayJST.Month, myGdayJST.Day + ((myGdayJST.Hour - 9) / 24)) - 2451545) / 36525 'jde2000からの何センチ目か
 
         ' Gaussian gravitational constant. A body with a = 1 AU moves k radians of mean anomaly
         ' per day.
@@ -292,7 +292,7 @@ Public Class Comet
         Dim dblF1 As Double
 
         '-----
-        Dim jdt As Double = julianDayTime(myGdayJst.Year, myGdayJst.Month, myGdayJst.Day + (myGdayJst.Hour / 24))
+        Dim jdt As Double = julianDayTime(myGdayJst.Year, myGdayJst.Month, myGdayJst.Day + ((myGdayJst.Hour - 9) / 24))
         '-----
         If myKepl.e > 1 Then
             '双曲線軌道
@@ -376,7 +376,7 @@ Public Class Comet
     Private Function getSekkeiSekii(ByVal myPos As EC, ByVal myGdayJst As Date, ByVal myPQ As PQ) As Tenmon.strcSekkeiSekiiZahyo
         Dim ret As Tenmon.strcSekkeiSekiiZahyo
 
-        Dim jdt As Double = julianDayTime(myGdayJst.Year, myGdayJst.Month, myGdayJst.Day + (myGdayJst.Hour / 24))
+        Dim jdt As Double = julianDayTime(myGdayJst.Year, myGdayJst.Month, myGdayJst.Day + ((myGdayJst.Hour - 9) / 24))
 
         Dim x As Double
         Dim y As Double

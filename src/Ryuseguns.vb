@@ -220,12 +220,17 @@ Public Class Ryuseguns
 
                 strS = Me.myRyuseguns(j).endDay.Month.ToString
                 strD = Me.myRyuseguns(j).endDay.Day.ToString
-                If myRyuseguns(j).startDay < myRyuseguns(j).endDay Then
+                If myRyuseguns(j).startDay < DateTime.Parse(strY & "/" & strS & "/" & strD) Then
                     strY = y.ToString
                 Else
                     strY = (y + 1).ToString
                 End If
                 Me.myRyuseguns(j).endDay = DateTime.Parse(strY & "/" & strS & "/" & strD)
+                ' A shower running over the new year that is still on in January began the year before.
+                If MyBase.gDayJST <= myRyuseguns(j).endDay.AddYears(-1) Then
+                    myRyuseguns(j).startDay = myRyuseguns(j).startDay.AddYears(-1)
+                    myRyuseguns(j).endDay = myRyuseguns(j).endDay.AddYears(-1)
+                End If
 
             Next
         End Set

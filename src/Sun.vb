@@ -42,7 +42,7 @@ Public Class Sun
             strClms = strRows(i).Split(",")
             pSsi(i).n = Val(strClms(0)) '項数
             pSsi(i).a = Val(strClms(1)) '振幅
-            pSsi(i).t = Val(strClms(2)) '1の時、日数をT乗せたものが、振幅となる。Tは、2000年から数えた千年紀
+            pSsi(i).t = Val(strClms(2)) '1の時、日数をT乗せたものが、振幅となる。Tは、2000年から数えたユリウス世紀
             pSsi(i).b = Val(strClms(3)) '角速度
             pSsi(i).c = Val(strClms(4)) '初期位相
         Next

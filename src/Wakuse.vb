@@ -230,7 +230,7 @@ Public Class Wakuse
     Private Function getUVW(ByVal uvw As stcSsiSsk()) As Double
         Dim intMaxU As Integer
 
-        Dim dblT As Double = t.T(gDayJst) '何千年前かを計算
+        Dim dblT As Double = t.T(gDayJst) 'J2000から何ユリウス世紀か
 
         Dim L As Double
         Dim A_L As Double

@@ -1,0 +1,73 @@
+Imports tongari
+
+''' <summary>The tables the chart is drawn from, read by the program's own classes.</summary>
+Public Class SkyTests
+
+    Private Shared ReadOnly Sky As New TongariBoshi
+
+    Private Shared Sub SetTokyo(ByVal t As TongariBoshi, ByVal d As Date)
+        t.hokuiDo = 35.69
+        t.tokeiDo = 139.69
+        t.gDayJST = d
+    End Sub
+
+    <Fact>
+    Public Sub CataloguesLoadWithTheirStars()
+        Dim k = Sky.koses
+        Assert.InRange(k.starsNum, 9096, 9110)
+        ' Sirius, HR 2491.
+        Assert.Equal(6.75, k(2491).sekkei.ji, 1)
+        Assert.Equal(-16.7, k(2491).sekii.deg, 1)
+        Assert.Equal("A", k(2491).spectrum)
+        Assert.Equal(110, Sky.messiers.starsNum)
+        Assert.Equal(93, Sky.seiza.seizaNum)
+        ' Every constellation name has a brightest star in YALE45: Orion's is Rigel, HR 1713.
+        Assert.Equal(1713, Sky.seiza.getMaxTokyuKoseNumByName("オリオン座"))
+        Dim hip As New Koses(Sky.zahyo, Sky.sun, "hip_main")
+        Assert.InRange(hip.starsNum, 8000, 121000)
+        ' Sirius is HIP 32349, with B-V colour.
+        Assert.Equal(-16.7, hip(32349).sekii.deg, 1)
+        Assert.NotEqual(Color.Black, hip(32349).realcolor)
+    End Sub
+
+    <Fact>
+    Public Sub OrionIsHighInTheSouthOnAFebruaryEveningInTokyo()
+        SetTokyo(Sky, New Date(2024, 2, 1, 21, 0, 0))
+        ' Betelgeuse (HR 2061) and Rigel (HR 1713): hoiJi ±12 is south.
+        For Each hr In {2061, 1713}
+            Dim c = Sky.seiza.koses.koseChihei(hr)
+            Assert.InRange(c.kodoDo, 35, 75)
+            Assert.InRange(Math.Abs(c.hoiJi), 10, 12)
+        Next
+        ' Scorpius' Antares (HR 6134) is below the horizon then.
+        Assert.True(Sky.seiza.koses.koseChihei(6134).kodoDo < 0)
+    End Sub
+
+    <Fact>
+    Public Sub HiddenConstellationHidesItsNameAndUnknownNamesAreIgnored()
+        Dim s = Sky.seiza
+        s.aSeizaShowByName("オリオン座") = False
+        Assert.False(s.aSeizaShowByIndex(17))
+        Assert.True(s("オリオン座"))
+        s.aSeizaShowByName("オリオン座") = True
+        ' Star names are not constellations: Names draws them without the per-name check.
+        Assert.False(s("シリウス"))
+        s.aSeizaShowByName("no such") = False
+        Assert.Equal(0, s.getMaxTokyuKoseNumByName("no such"))
+    End Sub
+
+    <Fact>
+    Public Sub YearCrossingMeteorShowerIsActiveInEarlyJanuary()
+        Dim r As New Ryuseguns(Sky.zahyo, Sky.sun)
+        Dim showers = CType(GetField(r, "myRyuseguns"), ARyusegun())
+        Dim quadrantids = showers.First(Function(a) a IsNot Nothing AndAlso a.name = "しぶんぎ座")
+        Dim perseids = showers.First(Function(a) a IsNot Nothing AndAlso a.name = "ペルセウス座")
+        r.gDayJST = New Date(2025, 1, 3, 21, 0, 0)
+        Assert.Equal(New Date(2024, 12, 28), quadrantids.startDay)
+        Assert.Equal(New Date(2025, 1, 12), quadrantids.endDay)
+        r.gDayJST = New Date(2030, 8, 12, 21, 0, 0)
+        Assert.Equal(New Date(2030, 8, 24), perseids.endDay)
+        Assert.Equal(New Date(2031, 1, 12), quadrantids.endDay)
+    End Sub
+
+End Class
