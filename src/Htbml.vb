@@ -267,7 +267,7 @@ Public Class Htbml
         strHtbmlText &= "   <comet show=" & tb.comet.show.ToString _
             & " color=" & toHtmlColor(tb.comet.color) _
             & " width=" & Int(tb.comet.width * pxTomm + 0.1).ToString _
-            & " name=" & tb.comet.name _
+            & " name=""" & tb.comet.name & """" _
             & " TTyear=" & tb.comet.TTyear.ToString _
             & " TTmonth=" & tb.comet.TTmonth.ToString _
             & " TTday=" & tb.comet.TTday.ToString _

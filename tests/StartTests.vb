@@ -20,4 +20,46 @@ Public Class StartTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub RedrawTakesThePlaceDateAndOptionsFromTheControls()
+        Dim f = NewForm()
+        Dim t = Tb(f)
+        f.ComboBoxKen.SelectedIndex = 46
+        f.DateTimePicker1.Value = New Date(2024, 8, 12, 22, 30, 0)
+        f.CheckBoxSeizaSen.Checked = False
+        f.NumericUpDownSeiyaR.Value = 120
+        Assert.True(t.seiza.show)
+        f.ButtonDraw.PerformClick()
+        Assert.Equal("沖縄県", t.Location.ken)
+        Assert.InRange(t.hokuiDo, 24, 27)
+        Assert.Equal(New Date(2024, 8, 12, 22, 30, 0), t.gDayJST)
+        Assert.False(t.seiza.show)
+        ' A larger star field makes a larger sheet: (radius + frame) x 2 in px.
+        Assert.Equal((t.zahyo.seiyaR + t.zahyo.wakuWidth) * 2, t.zahyo.paperWidth)
+        Assert.Equal(t.zahyo.paperWidth, f.PictureBoxTongariboshi.Width)
+        f.ComboBoxZoom.SelectedItem = "200%"
+        Assert.Equal(t.zahyo.paperWidth * 2, f.PictureBoxTongariboshi.Width)
+        f.Close()
+    End Sub
+
+    ''' <summary>Settings shown in the controls and read back give the same htb text: nothing is lost either way.</summary>
+    <Fact>
+    Public Sub ControlsShowAndGiveBackEverySetting()
+        Dim f = NewForm()
+        Dim h As New Htbml
+        h.makeHtbmlText(Tb(f))
+        Dim text = h.htbmlText.Replace("catalog=yale", "catalog=hip_main").Replace("realShow=False", "realShow=True") _
+            .Replace("minmag=6", "minmag=8.5").Replace("style=solid", "style=dash").Replace("color=Navy", "color=#102030") _
+            .Replace("show=True", "show=False").Replace("name=""オリオン座"" show=False", "name=""オリオン座"" show=True")
+        Dim edited As New Htbml
+        edited.setHtbml(text)
+        SetField(f, "myHtbml", edited)
+        CallPrivate(f, "applyHtbml")
+        Assert.True(f.RadioButtonHIP.Checked)
+        Assert.True(f.RadioButtonMWay2.Checked)
+        h.makeHtbmlText(Tb(f))
+        Assert.Equal(text, h.htbmlText)
+        f.Close()
+    End Sub
+
 End Class
