@@ -64,7 +64,7 @@ Partial Public Class FormMain
         ' 星座のチェックボックス
         colCheckBoxSeiza = New Collection
         For i = 1 To 93
-            Dim cb As CheckBox = CType(Me.GetType.GetField("_CheckBoxSeiza" & i, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Me), CheckBox)
+            Dim cb As CheckBox = CType(Me.Controls.Find("CheckBoxSeiza" & i, True)(0), CheckBox)
             colCheckBoxSeiza.Add(cb, "CheckBoxSeiza" & i)
             If i <= myTb.seiza.seizaNum Then cb.Text = myTb.seiza.name(i)
         Next
