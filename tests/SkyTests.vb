@@ -70,4 +70,26 @@ Public Class SkyTests
         Assert.Equal(New Date(2031, 1, 12), quadrantids.endDay)
     End Sub
 
+    Private Shared Function Separation(ByVal ra1 As Double, ByVal dec1 As Double, ByVal ra2 As Double, ByVal dec2 As Double) As Double
+        Dim r = Math.PI / 180
+        Return Math.Acos(Math.Sin(dec1 * r) * Math.Sin(dec2 * r) + Math.Cos(dec1 * r) * Math.Cos(dec2 * r) * Math.Cos((ra1 - ra2) * 15 * r)) / r
+    End Function
+
+    <Fact>
+    Public Sub SunMoonAndPlanetsAreWhereTheyWere()
+        SetTokyo(Sky, New Date(2000, 1, 1, 21, 0, 0))
+        Assert.Equal(18.75, Sky.sun.getSekkei.ji Mod 24, 1)
+        Assert.Equal(-23.0, Sky.sun.getSekii.deg, 1)
+        ' Full moon 2024-01-26 02:54 JST: opposite the Sun (the Moon's latitude keeps it ~5° off), age ~14.8 days.
+        SetTokyo(Sky, New Date(2024, 1, 26, 2, 54, 0))
+        Dim sep = Separation(Sky.sun.getSekkei.ji, Sky.sun.getSekii.deg, Sky.moon.getSekkei.ji, Sky.moon.getSekii.deg)
+        Assert.InRange(sep, 174, 176)
+        Assert.InRange(Sky.moon.getGetsurei, 14, 15.7)
+        ' Jupiter at opposition 2023-11-03 (RA 2h33m, Dec +13.5) and Saturn 2023-08-27 (22h24m, -11.9), J2000.
+        SetTokyo(Sky, New Date(2023, 11, 3, 12, 0, 0))
+        Assert.InRange(Separation(Sky.jupiter.getSekkei.ji, Sky.jupiter.getSekii.deg, 2.55, 13.54), 0, 0.2)
+        SetTokyo(Sky, New Date(2023, 8, 27, 12, 0, 0))
+        Assert.InRange(Separation(Sky.saturn.getSekkei.ji, Sky.saturn.getSekii.deg, 22.405, -11.88), 0, 0.2)
+    End Sub
+
 End Class
