@@ -8,8 +8,7 @@ Partial Public Class FormMain
     '''' <summary>景色編集のタブを開く</summary>
     ''----------------------------------------------------------------
     Private Sub ToolStripMenuItemMountains_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemMountains.Click
-        If Not TabControlMain.TabPages.Contains(TabPageMountains) Then TabControlMain.TabPages.Add(TabPageMountains)
-        TabControlMain.SelectedTab = TabPageMountains
+        showTabPage(TabPageMountains)
         PictureBoxMountains.Size = New Size(myEditMountains.width, myEditMountains.height)
         PictureBoxMountains.Invalidate()
     End Sub
@@ -101,8 +100,7 @@ Partial Public Class FormMain
                     Exit Sub
             End Select
         End If
-        TabControlMain.TabPages.Remove(TabPageMountains)
-        TabControlMain.SelectedTab = TabPageTongari
+        closeTabPage(TabPageMountains)
     End Sub
 
     ''----------------------------------------------------------------
@@ -110,8 +108,7 @@ Partial Public Class FormMain
     ''----------------------------------------------------------------
     Private Sub ToolStripMenuItemComet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemComet.Click
         setCometBoxes()
-        If Not TabControlMain.TabPages.Contains(TabPageComet) Then TabControlMain.TabPages.Add(TabPageComet)
-        TabControlMain.SelectedTab = TabPageComet
+        showTabPage(TabPageComet)
     End Sub
 
     ''' <summary>myTb.cometの軌道要素を入力欄に入れる。</summary>
@@ -173,8 +170,7 @@ Partial Public Class FormMain
     '''' <summary>彗星軌道要素のタブを閉じる</summary>
     ''----------------------------------------------------------------
     Private Sub ToolStripButtonTabCometClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTabCometClose.Click
-        TabControlMain.TabPages.Remove(TabPageComet)
-        TabControlMain.SelectedTab = TabPageTongari
+        closeTabPage(TabPageComet)
     End Sub
 
 End Class

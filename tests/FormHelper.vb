@@ -50,7 +50,7 @@ Public Module FormHelper
         AddHandler tm.Tick, Sub()
                                 For Each w As Form In Application.OpenForms.Cast(Of Form).ToArray
                                     If w.Modal Then
-                                        seen.Add(w.Text & ":" & String.Join("|", AllTexts(w)))
+                                        seen.Add(w.Text & ":" & String.Join("|", AllTexts(w)) & "|" & CStr(w.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(w))) ' Mono paints a message box text itself
                                         Dim b As Button = AllControls(w).OfType(Of Button).FirstOrDefault(Function(x) answer IsNot Nothing AndAlso x.Text.StartsWith(answer))
                                         If b IsNot Nothing Then b.PerformClick() Else w.Close()
                                     End If
