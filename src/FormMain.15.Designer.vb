@@ -224,6 +224,7 @@ Partial Class FormMain
         '
         'ComboBoxLineStyleOnBar
         '
+        Me.ComboBoxLineStyleOnBar.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxLineStyleOnBar.FormattingEnabled = True
         Me.ComboBoxLineStyleOnBar.Location = New System.Drawing.Point(738, 26)
         Me.ComboBoxLineStyleOnBar.Name = "ComboBoxLineStyleOnBar"

@@ -537,7 +537,7 @@ Partial Public Class FormMain
     ''------------------------------------------------------------------------------------
     ''------------------------------------------------------------------------------------
     Private Sub ComboBoxLineStyleOnBar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxLineStyleOnBar.SelectedIndexChanged
-
+        LineStyle = ComboBoxLineStyleOnBar.SelectedIndex
     End Sub
     ''------------------------------------------------------------------------------------
     ''------------------------------------------------------------------------------------
@@ -545,8 +545,8 @@ Partial Public Class FormMain
 
     End Sub
     ''--------------------------------------------------------------------------
-    Private Sub UsrOdCombo1_selected(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub UsrOdCombo1_selected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsrOdCombo1.ColorSelected
+        LabelUserText.ForeColor = UsrOdCombo1.selectedColor
     End Sub
     ''--------------------------------------------------------------------------
 

@@ -83,23 +83,11 @@ Partial Public Class FormMain
         LabelUserText.Text = TextBox1.Text
     End Sub
 
-    ''' <summary>選んだ色を見本に写す。</summary>
-    Private Sub UsrOdCombo1_ColorSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsrOdCombo1.ColorSelected
-        LabelUserText.ForeColor = UsrOdCombo1.selectedColor
-    End Sub
-
     ''' <summary>絵の上の点（画素）を、書き込みをしまう単位（用紙の左上からの、ズーム1の画素）にする。</summary>
     Private Function toPaper(ByVal px As Integer, ByVal py As Integer) As PointF
         With myTb.zahyo
             Return New PointF(CSng(px / myTb.zoom - (.X0 - .paperWidth / 2)), CSng(py / myTb.zoom - (.Y0 - .paperHeight / 2)))
         End With
-    End Function
-
-    ''' <summary>
-    ''' 線種の番号。線種の欄は書き込める形なので、キーで選ぶとSelectedIndexが-1のままのことがある。文字で探す。
-    ''' </summary>
-    Private Function lineStyleOnBar() As Integer
-        Return Max(0, ComboBoxLineStyleOnBar.FindStringExact(ComboBoxLineStyleOnBar.Text))
     End Function
 
     ''' <summary>
@@ -176,7 +164,7 @@ Partial Public Class FormMain
                 l.p2 = toPaper(X2, Y2)
                 l.color = UsrOdCombo1.selectedColor
                 l.width = CInt(NumericUpDownLineWidthOnBar.Value)
-                l.style = lineStyleOnBar()
+                l.style = LineStyle
                 myTb.userLines.addLine(l)
                 myUserDraws.add(UserDraws.enmItems.line)
             End If
@@ -188,7 +176,7 @@ Partial Public Class FormMain
                 s.height = CSng(Abs(Y2 - Y1) / myTb.zoom)
                 s.lineColor = UsrOdCombo1.selectedColor
                 s.lineWidth = CInt(NumericUpDownLineWidthOnBar.Value)
-                s.lineStyle = lineStyleOnBar()
+                s.lineStyle = LineStyle
                 myTb.userSquares.addSquare(s)
                 myUserDraws.add(UserDraws.enmItems.square)
             End If
