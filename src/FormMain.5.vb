@@ -34,6 +34,12 @@ Partial Public Class FormMain
     '''' <summary>外わくの幅を変えたとき：用紙の大きさと原点を計算しなおす</summary>
     ''------------------------------------------------------------------------------------
     Private Sub setPrmSeiyaWakuWidth_B()
+        setPrmSeiyaWakuWidthValues()
+        setPictureBox()
+    End Sub
+
+    ''' <summary>用紙の大きさと原点を星野部の半径と外わくの幅から計算しなおす（Htbml.setParamと同じ）。</summary>
+    Private Sub setPrmSeiyaWakuWidthValues()
         With myTb.zahyo
             .wakuWidth = CInt(NumericUpDownWakuWidth.Value * CDec(mmToPx))
             .paperWidth = (.seiyaR + .wakuWidth) * 2
@@ -41,7 +47,6 @@ Partial Public Class FormMain
             .X0 = CInt(.paperWidth / 2)
             .Y0 = CInt(.paperHeight / 2)
         End With
-        setPictureBox()
     End Sub
 
     ''------------------------------------------------------------------------------------

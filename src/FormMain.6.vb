@@ -315,17 +315,6 @@ Partial Public Class FormMain
         setPrmColor()
     End Sub
 
-    ''' <summary>用紙の大きさと原点を星野部の半径と外わくの幅から計算しなおす。</summary>
-    Private Sub setPrmSeiyaWakuWidthValues()
-        With myTb.zahyo
-            .wakuWidth = NumericUpDownWakuWidth.Value * mmToPx
-            .paperWidth = (.seiyaR + .wakuWidth) * 2
-            .paperHeight = CInt(.paperWidth * Sqrt(2))
-            .X0 = CInt(.paperWidth / 2)
-            .Y0 = CInt(.paperHeight / 2)
-        End With
-    End Sub
-
     ''----------------------------------------------------------------
     '''' <summary>色見本の色をmyTbに入れる（setCntrlColorの逆）</summary>
     ''----------------------------------------------------------------
