@@ -69,7 +69,7 @@ Public Class FileTests
     Public Sub PrintPutsTheSheetAtRealSizeOnTwoPages()
         Dim f = NewForm()
         Dim t = Tb(f)
-        Dim outDir = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim outDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before = If(IO.Directory.Exists(outDir), IO.Directory.GetFiles(outDir, "*.pdf"), New String() {})
         ' The sky disc's edge is measured on the centre row, so no hills cover it.
         t.landscape.show = False
