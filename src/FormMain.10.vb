@@ -100,6 +100,7 @@ Partial Public Class FormMain
                     Exit Sub
             End Select
         End If
+        F_DrawMountains = False
         closeTabPage(TabPageMountains)
     End Sub
 

@@ -26,6 +26,7 @@ Partial Public Class FormMain
             UsrConColorMoon.selectedColor = myTb.moon.color
             UsrConColorMoonKage.selectedColor = myTb.moon.kageColor
             UsrConColorMoonDay.selectedColor = myTb.moon.dayColor
+            UsrConColorMercury.selectedColor = myTb.mercury.color
             UsrConColorVenus.selectedColor = myTb.venus.color
             UsrConColorMars.selectedColor = myTb.mars.color
             UsrConColorJupiter.selectedColor = myTb.jupiter.color
@@ -50,7 +51,7 @@ Partial Public Class FormMain
             UsrConColorGetsure.selectedColor = myTb.moon.fontColor
             UsrConColorNameComet.selectedColor = myTb.comet.nameFontColor
             UsrConColorNameMeteor.selectedColor = myTb.ryusegun.nameFontColor
-            UsrConColorNumMessier.selectedColor = myTb.messiers.nameFontColor
+            UsrConColorNameMessier.selectedColor = myTb.messiers.nameFontColor
             UsrConColorNumMessier.selectedColor = myTb.messiers.numFontColor
             UsrConColorHRNum.selectedColor = myTb.koses.numFontColor
             UsrConColorHoui.selectedColor = myTb.waku.houiFontColor

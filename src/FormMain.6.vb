@@ -550,8 +550,6 @@ Partial Public Class FormMain
             setUDValue(NumericUpDownSizeFont, .waku.fontSize * pxToPt)
         End With
         setCntrlColor()
-        UsrConColorMercury.selectedColor = myTb.mercury.color
-        UsrConColorNameMessier.selectedColor = myTb.messiers.nameFontColor
         F_SetCntrl = False
     End Sub
 

@@ -10,6 +10,8 @@ Partial Public Class FormMain
     '''' <summary>新規作成：書き込みを消し、既定の設定から始める</summary>
     ''----------------------------------------------------------------
     Private Sub ToolStripButtonNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonNew.Click, ToolStripMenuItemNew.Click
+        ' 既定のhtbの景色ファイルが無いときも、組み込みの景色に戻す。
+        myTb.landscape.reset()
         loadDefault()
         Me.Text = TongariName
     End Sub
@@ -93,6 +95,8 @@ Partial Public Class FormMain
     '''' <summary>印刷</summary>
     ''----------------------------------------------------------------
     Private Sub ToolStripButtonPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonPrint.Click, ToolStripMenuItemPrint.Click
+        ' プレビューは印刷の道具を差し替えたままにするので、印刷の道具に戻す。
+        PrintDocument1.PrintController = New StandardPrintController
         PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             PrintDocument1.Print()
@@ -103,6 +107,8 @@ Partial Public Class FormMain
     '''' <summary>印刷プレビュー</summary>
     ''----------------------------------------------------------------
     Private Sub ToolStripButtonPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonPreview.Click, ToolStripMenuItemPreview.Click
+        ' 印刷のダイアログは印刷の道具を包んだままにするので、プレビューの道具にする。
+        PrintDocument1.PrintController = New PreviewPrintController
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
     End Sub

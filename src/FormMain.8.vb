@@ -155,7 +155,6 @@ Partial Public Class FormMain
         Dim l As AUserLine
         Dim s As AUserSquare
 
-        ' F_MusDragはClickが見るので、次に押すまで残す。
         F_MusDown = False
         If F_MusDrag And F_BtnDrawLine Then
             If canAddUserDraw() Then
@@ -181,6 +180,8 @@ Partial Public Class FormMain
                 myUserDraws.add(UserDraws.enmItems.square)
             End If
         End If
+        ' Clickはもう済んでいる。線・四角形の見本は描いている途中だけ描く。
+        F_MusDrag = False
         If Not (F_BtnDrawLine Or F_BtnDrawSquare Or F_BtnDrawText Or F_BtnDrawChuji) Then PictureBoxTongariboshi.Cursor = Cursors.Default
         PictureBoxTongariboshi.Invalidate()
     End Sub

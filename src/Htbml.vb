@@ -420,8 +420,8 @@ Public Class Htbml
         ' User texts, lines, squares and insets are numbered from 1 in their collections.
         For i = 1 To tb.userTexts.textsNum
             strHtbmlText &= " <text onField=" & tb.userTexts(i).onSeiya.ToString _
-                & " left=" & Int(tb.userTexts(i).x * pxTomm).ToString _
-                & " top=" & Int(tb.userTexts(i).y * pxTomm).ToString _
+                & " left=" & Int(tb.userTexts(i).x * pxTomm + 0.1).ToString _
+                & " top=" & Int(tb.userTexts(i).y * pxTomm + 0.1).ToString _
                 & " color=" & toHtmlColor(tb.userTexts(i).color) _
                 & " size=" & Int(tb.userTexts(i).fontSize * pxToPt + 0.3).ToString _
                 & " font=""" & tb.userTexts(i).fontName & """" _
@@ -432,28 +432,28 @@ Public Class Htbml
         Next i
         For i = 1 To tb.userLines.linesNum
             strHtbmlText &= " <line color=" & toHtmlColor(tb.userLines(i).color) _
-                & " x1=" & Int(tb.userLines(i).p1.X * pxTomm).ToString _
-                & " y1=" & Int(tb.userLines(i).p1.Y * pxTomm).ToString _
-                & " x2=" & Int(tb.userLines(i).p2.X * pxTomm).ToString _
-                & " y2=" & Int(tb.userLines(i).p2.Y * pxTomm).ToString _
+                & " x1=" & Int(tb.userLines(i).p1.X * pxTomm + 0.1).ToString _
+                & " y1=" & Int(tb.userLines(i).p1.Y * pxTomm + 0.1).ToString _
+                & " x2=" & Int(tb.userLines(i).p2.X * pxTomm + 0.1).ToString _
+                & " y2=" & Int(tb.userLines(i).p2.Y * pxTomm + 0.1).ToString _
                 & " width=" & tb.userLines(i).width.ToString _
                 & " style=" & toLineStyle(tb.userLines(i).style) _
                 & " />" & ControlChars.CrLf
         Next i
         For i = 1 To tb.userSquares.squaresNum
             strHtbmlText &= " <square color=" & toHtmlColor(tb.userSquares(i).lineColor) _
-                & " x=" & Int(tb.userSquares(i).p1.X * pxTomm).ToString _
-                & " y=" & Int(tb.userSquares(i).p1.Y * pxTomm).ToString _
-                & " width=" & Int(tb.userSquares(i).width * pxTomm).ToString _
-                & " height=" & Int(tb.userSquares(i).height * pxTomm).ToString _
+                & " x=" & Int(tb.userSquares(i).p1.X * pxTomm + 0.1).ToString _
+                & " y=" & Int(tb.userSquares(i).p1.Y * pxTomm + 0.1).ToString _
+                & " width=" & Int(tb.userSquares(i).width * pxTomm + 0.1).ToString _
+                & " height=" & Int(tb.userSquares(i).height * pxTomm + 0.1).ToString _
                 & " lineWidth=" & tb.userSquares(i).lineWidth.ToString _
                 & " lineStyle=" & toLineStyle(tb.userSquares(i).lineStyle) _
                 & " />" & ControlChars.CrLf
         Next i
         For i = 1 To tb.chujis.chujiNum
-            ' top and left are written in whole mm, truncated; zoom is written unconverted.
-            strHtbmlText &= " <chuji top=" & Int(tb.chujis(i).y * pxTomm).ToString _
-                & " left=" & Int(tb.chujis(i).x * pxTomm).ToString _
+            ' top and left are written in whole mm; zoom is written unconverted.
+            strHtbmlText &= " <chuji top=" & Int(tb.chujis(i).y * pxTomm + 0.1).ToString _
+                & " left=" & Int(tb.chujis(i).x * pxTomm + 0.1).ToString _
                 & " zoom=" & tb.chujis(i).zoom.ToString _
                 & " />" & ControlChars.CrLf
         Next i
@@ -826,6 +826,9 @@ Public Class Htbml
                                 Case "style"
                                     tb.seiya.houiStyle = getStyle(subValue)
                                     Exit Select
+                                Case "width"
+                                    tb.seiya.houiWidth = Val(subValue)
+                                    Exit Select
                             End Select
                         Case "height"
                             Select Case attrValue.ToLower
@@ -837,6 +840,9 @@ Public Class Htbml
                                     Exit Select
                                 Case "style"
                                     tb.seiya.kodoStyle = getStyle(subValue)
+                                    Exit Select
+                                Case "width"
+                                    tb.seiya.kodoWidth = Val(subValue)
                                     Exit Select
                             End Select
                         Case "mercury"
