@@ -26,11 +26,8 @@ Partial Public Class FormMain
     ''----------------------------------------------------------------
     Private Sub PictureBoxMountains_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxMountains.MouseDown
         If e.Button = MouseButtons.Left Then
-            ' EditMountainsが持てるのは600点まで。
-            If myEditMountains.pointsNum >= 600 Then Exit Sub
             myEditMountains.addPoint(e.X, e.Y)
         ElseIf e.Button = MouseButtons.Right Then
-            If myEditMountains.pointsNum = 0 Then Exit Sub
             myEditMountains.delLastPoint()
         Else
             Exit Sub
@@ -133,16 +130,6 @@ Partial Public Class FormMain
     '''' <summary>入力した軌道要素を彗星にセットして描きなおす</summary>
     ''----------------------------------------------------------------
     Private Sub ButtonSetOrbital_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSetOrbital.Click
-        ' 一つでも数でなければ、何もセットしない。
-        For Each box As TextBox In New TextBox() {TextBoxCometTyear, TextBoxCometTmonth, TextBoxCometTday, TextBoxCometE, _
-                TextBoxCometQ, TextBoxCometPeri, TextBoxCometNode, TextBoxCometIncl, TextBoxCometTailL}
-            If Not IsNumeric(box.Text) Then
-                MsgBox("数値でない項目があります。" & ControlChars.CrLf & "軌道要素はセットされませんでした。", MsgBoxStyle.Exclamation, "とんがり星")
-                box.Focus()
-                box.SelectAll()
-                Exit Sub
-            End If
-        Next
         With myTb.comet
             .name = TextBoxCometName.Text
             .setJDT(CInt(TextBoxCometTyear.Text), CInt(TextBoxCometTmonth.Text), CDbl(TextBoxCometTday.Text))

@@ -235,6 +235,7 @@ Partial Class FormMain
         '
         Me.NumericUpDownFontSizeOnBar.Location = New System.Drawing.Point(694, 26)
         Me.NumericUpDownFontSizeOnBar.Maximum = New Decimal(New Integer() {72, 0, 0, 0})
+        Me.NumericUpDownFontSizeOnBar.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.NumericUpDownFontSizeOnBar.Name = "NumericUpDownFontSizeOnBar"
         Me.NumericUpDownFontSizeOnBar.Size = New System.Drawing.Size(40, 19)
         Me.NumericUpDownFontSizeOnBar.TabIndex = 44

@@ -42,7 +42,6 @@ Partial Public Class FormMain
         Do While myLocations.ken(i, 0) <> ""
             ComboBoxKen.Items.Add(myLocations.ken(i, 0))
             i += 1
-            If i > 48 Then Exit Do
         Loop
         ComboBoxSeiya.Items.AddRange(paperNames)
         ' フォント
@@ -59,7 +58,7 @@ Partial Public Class FormMain
             c.Items.AddRange(lineStyles)
         Next
         ComboBoxLineStyleOnBar.Items.AddRange(New String() {"実線", "点線", "破線", "実線の矢印", "点線の矢印", "破線の矢印", "実線の矢印(塗)", "点線の矢印(塗)", "破線の矢印(塗)"})
-        ComboBoxPatternKeshiki.Items.AddRange(New String() {"塗りつぶし", "点", "格子", "斜線", "ジグザグ"})
+        ComboBoxPatternKeshiki.Items.AddRange(New String() {"塗りつぶし", "点", "格子", "横線", "ジグザグ"})
 
         ' 星座のチェックボックス
         colCheckBoxSeiza = New Collection
@@ -84,9 +83,7 @@ Partial Public Class FormMain
 
         ' 描画の道具
         UsrOdCombo1.selectedIndex(0)
-        NumericUpDownFontSizeOnBar.Minimum = 1
         NumericUpDownFontSizeOnBar.Value = 12
-        NumericUpDownLineWidthOnBar.Value = 1
         ComboBoxLineStyleOnBar.SelectedIndex = 0
         ComboBoxFontNameOnBar.Text = FontFamily.GenericSansSerif.Name
         LabelUserText.Font = New Font(FontFamily.GenericSansSerif, CSng(NumericUpDownFontSizeOnBar.Value * myTb.zoom))

@@ -27,41 +27,23 @@ Partial Public Class FormMain
         End If
     End Sub
 
-    ''' <summary>
-    ''' htbファイルを読み込んで表示する。htbでないファイルは、星図も書き込みも変えずに断る。
-    ''' </summary>
+    ''' <summary>htbファイルを読み込んで表示する。</summary>
     Private Sub openFile(ByVal fileName As String)
         Dim h As New Htbml
         h.openHtbml(IO.Path.GetDirectoryName(fileName), IO.Path.GetFileName(fileName))
-        If Not isHtbml(h.htbmlText) Then Exit Sub
         ' setParamは書き込みを追加するので、先に消す。
         clearUserDraws()
         myHtbml = h
-        applyHtbml()
+        If Not applyHtbml() Then Exit Sub
         HtbmlPath = IO.Path.GetDirectoryName(fileName)
         HtbmlFileName = IO.Path.GetFileName(fileName)
         Me.Text = TongariName & " - " & HtbmlFileName
     End Sub
 
-    ''' <summary>
-    ''' htbのテキストか。setParamは要素の無いテキストを何も言わずに受け入れるので、最初の要素がhtbmlかを見る。
-    ''' </summary>
-    Private Function isHtbml(ByVal text As String) As Boolean
-        ' 読み込みと同じく、#の行を除いた行を区切りなしでつないでから調べる。
-        Dim lines = text.Replace(ControlChars.Lf, "").Split(ControlChars.Cr).Where(Function(l) Not l.StartsWith("#"))
-        Dim entries() As String = New HtbmlEngine().getHtbml(String.Join("", lines))
-        If entries(1) Is Nothing OrElse Not entries(1).StartsWith("htbml;") Then
-            MsgBox("htbmlファイルではありません" & ControlChars.CrLf & "読み込めません", , "とんがり星")
-            Return False
-        End If
-        Return True
-    End Function
-
     ''----------------------------------------------------------------
     '''' <summary>保存：今の設定と書き込みをhtbファイルに書く</summary>
     ''----------------------------------------------------------------
     Private Sub ToolStripButtonSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonSave.Click, ToolStripMenuItemSave.Click
-        If Not IO.Directory.Exists(HtbmlPath) Then IO.Directory.CreateDirectory(HtbmlPath)
         SaveFileDialog1.InitialDirectory = IO.Path.GetFullPath(HtbmlPath)
         SaveFileDialog1.FileName = HtbmlFileName
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then

@@ -90,17 +90,6 @@ Partial Public Class FormMain
         End With
     End Function
 
-    ''' <summary>
-    ''' 書き込みはUserDrawsの履歴が100までなので、種類を合わせて100個までにする。
-    ''' </summary>
-    Private Function canAddUserDraw() As Boolean
-        With myTb
-            If .userLines.linesNum + .userTexts.textsNum + .userSquares.squaresNum + .chujis.chujiNum < 100 Then Return True
-        End With
-        MsgBox("書き込みは100個までです。", MsgBoxStyle.Exclamation, TongariName)
-        Return False
-    End Function
-
     ''----------------------------------------------------------------
     '''' <summary>絵の上でマウスを押したとき：線・四角形の始点、またはドラッグでのスクロールの始まり</summary>
     ''----------------------------------------------------------------
@@ -157,28 +146,24 @@ Partial Public Class FormMain
 
         F_MusDown = False
         If F_MusDrag And F_BtnDrawLine Then
-            If canAddUserDraw() Then
-                l = New AUserLine
-                l.p1 = toPaper(X1, Y1)
-                l.p2 = toPaper(X2, Y2)
-                l.color = UsrOdCombo1.selectedColor
-                l.width = CInt(NumericUpDownLineWidthOnBar.Value)
-                l.style = LineStyle
-                myTb.userLines.addLine(l)
-                myUserDraws.add(UserDraws.enmItems.line)
-            End If
+            l = New AUserLine
+            l.p1 = toPaper(X1, Y1)
+            l.p2 = toPaper(X2, Y2)
+            l.color = UsrOdCombo1.selectedColor
+            l.width = CInt(NumericUpDownLineWidthOnBar.Value)
+            l.style = LineStyle
+            myTb.userLines.addLine(l)
+            myUserDraws.add(UserDraws.enmItems.line)
         ElseIf F_MusDrag And F_BtnDrawSquare Then
-            If canAddUserDraw() Then
-                s = New AUserSquare
-                s.p1 = toPaper(Min(X1, X2), Min(Y1, Y2))
-                s.width = CSng(Abs(X2 - X1) / myTb.zoom)
-                s.height = CSng(Abs(Y2 - Y1) / myTb.zoom)
-                s.lineColor = UsrOdCombo1.selectedColor
-                s.lineWidth = CInt(NumericUpDownLineWidthOnBar.Value)
-                s.lineStyle = LineStyle
-                myTb.userSquares.addSquare(s)
-                myUserDraws.add(UserDraws.enmItems.square)
-            End If
+            s = New AUserSquare
+            s.p1 = toPaper(Min(X1, X2), Min(Y1, Y2))
+            s.width = CSng(Abs(X2 - X1) / myTb.zoom)
+            s.height = CSng(Abs(Y2 - Y1) / myTb.zoom)
+            s.lineColor = UsrOdCombo1.selectedColor
+            s.lineWidth = CInt(NumericUpDownLineWidthOnBar.Value)
+            s.lineStyle = LineStyle
+            myTb.userSquares.addSquare(s)
+            myUserDraws.add(UserDraws.enmItems.square)
         End If
         ' Clickはもう済んでいる。線・四角形の見本は描いている途中だけ描く。
         F_MusDrag = False
@@ -204,7 +189,6 @@ Partial Public Class FormMain
         End If
 
         If F_BtnDrawText And TextBox1.Text <> "" Then
-            If Not canAddUserDraw() Then Exit Sub
             t = New AUserText
             t.p1 = toPaper(p.X, p.Y)
             t.text = TextBox1.Text
@@ -215,7 +199,6 @@ Partial Public Class FormMain
             myTb.userTexts.addText(t)
             myUserDraws.add(UserDraws.enmItems.text)
         ElseIf F_BtnDrawChuji Then
-            If Not canAddUserDraw() Then Exit Sub
             c = New AChuji
             c.x = CInt(toPaper(p.X, p.Y).X)
             c.y = CInt(toPaper(p.X, p.Y).Y)

@@ -87,29 +87,17 @@ Partial Public Class FormMain
         If setHtbmlText() Then TabControlMain.SelectedTab = TabPageTongari
     End Sub
 
-    ''' <summary>編集中のテキストを星図に入れる。読めないテキストなら星図はそのままでFalse。</summary>
+    ''' <summary>編集中のテキストを星図に入れる。htbでないテキストならFalse。</summary>
     Private Function setHtbmlText() As Boolean
-        Dim hb As New Htbml
         ' setHtbmlはCRで切って各行の先頭1文字（CRLFのLF）を落とす。MonoのテキストボックスはEnterでLFだけを
         ' 入れ、残ったLFでタグの中身が読めなくなるので、改行をCRLFにそろえる。
         Dim text As String = TextBoxEditHtbml.Text.Replace(ControlChars.CrLf, ControlChars.Lf).Replace(ControlChars.Lf, ControlChars.CrLf)
         ' setHtbmlは先頭の1文字（ふつうは#）を落とすので、#の行で始まらなければ#の行を付ける。
         If Not text.StartsWith("#") Then text = "#" & ControlChars.CrLf & text
-        If Not isHtbml(text) Then Return False
-        ' setParamは読んだところからmyTbに入れていき、途中で断っても戻さない。
-        ' そこで、まず使い捨ての星図に読ませ、読めたときだけmyTbに入れる。
-        hb.setHtbml(text)
-        Try
-            If Not hb.setParam(New Options, New TongariBoshi, myLocations) Then Return False
-        Catch ex As Exception
-            MsgBox("htbテキストが読み込めません" & ControlChars.CrLf & ex.Message, MsgBoxStyle.Exclamation, TongariName)
-            Return False
-        End Try
         clearUserDraws()
         myHtbml = New Htbml
         myHtbml.setHtbml(text)
-        applyHtbml()
-        Return True
+        Return applyHtbml()
     End Function
 
     ''----------------------------------------------------------------
@@ -182,14 +170,14 @@ Partial Public Class FormMain
     '''' <summary>オンラインページ：戻る</summary>
     ''----------------------------------------------------------------
     Private Sub ToolStripButtonTabWebBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTabWebBack.Click
-        If WebBrowser1.CanGoBack Then WebBrowser1.GoBack()
+        WebBrowser1.GoBack()
     End Sub
 
     ''----------------------------------------------------------------
     '''' <summary>オンラインページ：進む</summary>
     ''----------------------------------------------------------------
     Private Sub ToolStripButtonTabWebFoward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTabWebFoward.Click
-        If WebBrowser1.CanGoForward Then WebBrowser1.GoForward()
+        WebBrowser1.GoForward()
     End Sub
 
     ''----------------------------------------------------------------

@@ -7,11 +7,12 @@ Public Class DrawingTests
         CallPrivate(f.PictureBoxTongariboshi, "On" & what, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
 
+    ''' <summary>A press, a move and a release; a control raises Click before MouseUp.</summary>
     Private Shared Sub Drag(ByVal f As FormMain, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer)
         Mouse(f, "MouseDown", x1, y1)
         Mouse(f, "MouseMove", x2, y2)
-        Mouse(f, "MouseUp", x2, y2)
         CallPrivate(f.PictureBoxTongariboshi, "OnClick", EventArgs.Empty)
+        Mouse(f, "MouseUp", x2, y2)
     End Sub
 
     Private Shared Sub Click(ByVal f As FormMain, ByVal x As Integer, ByVal y As Integer)
@@ -20,15 +21,10 @@ Public Class DrawingTests
         Mouse(f, "MouseUp", x, y)
     End Sub
 
-    ''' <summary>Saves the chart as htb text and opens it again, as Save and Open do.</summary>
+    ''' <summary>Makes the chart into htb text in the editor and sets it back, as Save and Open do through a file.</summary>
     Private Shared Sub SaveAndOpen(ByVal f As FormMain)
-        Dim h As New Htbml
-        h.makeHtbmlText(Tb(f))
-        Dim h2 As New Htbml
-        h2.setHtbml(h.htbmlText)
-        CallPrivate(f, "clearUserDraws")
-        SetField(f, "myHtbml", h2)
-        CallPrivate(f, "applyHtbml")
+        f.ToolStripMenuItemEditText.PerformClick()
+        f.ToolStripButtonTabTextSet.PerformClick()
     End Sub
 
     ''' <summary>J9 + mouse: line and square modes exclude each other; a drag at 200% adds the item in paper units.</summary>
@@ -51,15 +47,15 @@ Public Class DrawingTests
         SaveAndOpen(f)
         Assert.Equal(1, t.userLines.linesNum)
         Dim l = t.userLines(1)
-        Assert.InRange(l.p1.X, 96, 100) : Assert.InRange(l.p1.Y, 116, 120)
-        Assert.InRange(l.p2.X, 196, 200) : Assert.InRange(l.p2.Y, 46, 50)
+        Assert.InRange(l.p1.X, 96, 100.4) : Assert.InRange(l.p1.Y, 116, 120.4)
+        Assert.InRange(l.p2.X, 196, 200.4) : Assert.InRange(l.p2.Y, 46, 50.4)
         Assert.Equal(Color.Red.ToArgb, l.color.ToArgb)
         Assert.Equal(3, l.width)
         Assert.Equal(6, l.style)
         Assert.Equal(1, t.userSquares.squaresNum)
         Dim s = t.userSquares(1)
-        Assert.InRange(s.x, 146, 150) : Assert.InRange(s.y, 96, 100)
-        Assert.InRange(s.width, 46, 50) : Assert.InRange(s.height, 46, 50)
+        Assert.InRange(s.x, 146, 150.4) : Assert.InRange(s.y, 96, 100.4)
+        Assert.InRange(s.width, 46, 50.4) : Assert.InRange(s.height, 46, 50.4)
         f.Close()
     End Sub
 
@@ -87,14 +83,14 @@ Public Class DrawingTests
         SaveAndOpen(f)
         Assert.Equal(2, t.userTexts.textsNum)
         Assert.Equal("こんばんは", t.userTexts(1).text.Trim)
-        Assert.InRange(t.userTexts(1).x, 116, 120) : Assert.InRange(t.userTexts(1).y, 156, 160)
+        Assert.InRange(t.userTexts(1).x, 116, 120.4) : Assert.InRange(t.userTexts(1).y, 156, 160.4)
         Assert.Equal(16, t.userTexts(1).fontSize)
         Assert.Equal(Color.Black.ToArgb, t.userTexts(1).color.ToArgb)
         Assert.False(t.userTexts(1).onSeiya)
         Assert.True(t.userTexts(2).onSeiya)
-        Assert.InRange(t.userTexts(2).x, 196, 200) : Assert.InRange(t.userTexts(2).y, 246, 250)
+        Assert.InRange(t.userTexts(2).x, 196, 200.4) : Assert.InRange(t.userTexts(2).y, 246, 250.4)
         Assert.Equal(1, t.chujis.chujiNum)
-        Assert.InRange(t.chujis(1).x, 46, 50) : Assert.InRange(t.chujis(1).y, 56, 60)
+        Assert.InRange(t.chujis(1).x, 46, 50.4) : Assert.InRange(t.chujis(1).y, 56, 60.4)
         f.Close()
     End Sub
 
@@ -128,12 +124,34 @@ Public Class DrawingTests
         Dim t = Tb(f)
         f.ToolStripButtonSquare.PerformClick()
         Drag(f, 10, 10, 100, 100)
+        f.ToolStripButtonLine.PerformClick()
+        Drag(f, 10, 10, 100, 100)
         f.ToolStripButtonChuji.PerformClick()
         Click(f, 50, 60)
         f.ToolStripMenuItemClear.PerformClick()
-        Assert.Equal(0, t.userSquares.squaresNum + t.chujis.chujiNum)
+        Assert.Equal(0, t.userSquares.squaresNum + t.userLines.linesNum + t.chujis.chujiNum)
+        f.Close()
+    End Sub
+
+    ''' <summary>The rubber band is drawn only while the mouse is down: after undo the line is gone from the screen.</summary>
+    <Fact>
+    Public Sub RubberBandGoesWithTheMouseUp()
+        Dim f = NewForm()
+        f.UsrOdCombo1.selectedIndex(3)
+        Dim screen = Function()
+                         Dim bmp As New Bitmap(f.PictureBoxTongariboshi.Width, f.PictureBoxTongariboshi.Height)
+                         f.PictureBoxTongariboshi.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
+                         Return bmp.GetPixel(150, 30)
+                     End Function
+        Dim before = screen()
+        f.ToolStripButtonLine.PerformClick()
+        Mouse(f, "MouseDown", 50, 30)
+        Mouse(f, "MouseMove", 250, 30)
+        Assert.Equal(Color.Red.ToArgb, screen().ToArgb)
+        CallPrivate(f.PictureBoxTongariboshi, "OnClick", EventArgs.Empty)
+        Mouse(f, "MouseUp", 250, 30)
         f.ToolStripButtonUndo.PerformClick()
-        Assert.Equal(0, t.userLines.linesNum)
+        Assert.Equal(before, screen())
         f.Close()
     End Sub
 

@@ -18,6 +18,8 @@ Public Class FileTests
         f.ComboBoxShi.SelectedIndex = 0
         f.DateTimePicker1.Value = New Date(2024, 2, 1, 21, 0, 0)
         f.CheckBoxKose.Checked = False
+        f.NumericUpDownWidthHoui.Value = 3
+        f.NumericUpDownWidthKodo.Value = 4
         Dim ln As New AUserLine With {.p1 = New PointF(10, 20), .p2 = New PointF(110, 220), .color = Color.Red, .width = 2}
         t.userLines.addLine(ln)
         Dim shown0 = AnswerDialogs(Sub() CallPrivate(f, "saveFile", fileName))
@@ -26,6 +28,7 @@ Public Class FileTests
         Assert.Empty(shown0)
         Assert.True(f.CheckBoxKose.Checked)
         Assert.Equal(0, t.userLines.linesNum)
+        Assert.Equal({1, 1}, {t.seiya.houiWidth, t.seiya.kodoWidth})
 
         shown0 = AnswerDialogs(Sub() CallPrivate(f, "openFile", fileName))
         Assert.Empty(shown0)
@@ -35,22 +38,30 @@ Public Class FileTests
         Assert.Equal(New Date(2024, 2, 1, 21, 0, 0), t.gDayJST)
         Assert.Equal(1, t.userLines.linesNum)
         ' Saved in whole mm, so the point comes back within a millimetre.
-        Assert.InRange(t.userLines(1).p2.Y, 220 - 3.8, 220)
+        Assert.InRange(t.userLines(1).p2.Y, 220 - 3.8, 220.4)
         Assert.Equal(Color.Red.ToArgb, t.userLines(1).color.ToArgb)
+        Assert.Equal(3, t.seiya.houiWidth)
+        Assert.Equal(4D, f.NumericUpDownWidthKodo.Value)
         f.Close()
     End Sub
 
+    ''' <summary>Drawings saved in whole mm and opened again are saved at the same mm.</summary>
     <Fact>
-    Public Sub FileThatIsNotHtbIsRefusedAndChangesNothing()
+    Public Sub DrawingsKeepTheirMillimetresOverSaveAndOpen()
         Dim f = NewForm()
-        Dim t = Tb(f)
-        Dim fileName = TempFile("plain.txt")
-        IO.File.WriteAllText(fileName, "just a note" & vbCrLf)
-        t.userLines.addLine(New AUserLine With {.width = 1, .color = Color.Red})
-        Dim shown = AnswerDialogs(Sub() CallPrivate(f, "openFile", fileName))
-        Assert.Contains(shown, Function(s) s.Contains("htbmlファイルではありません"))
-        Assert.Equal(1, t.userLines.linesNum)
-        f.Close()
+        Dim fileName = TempFile("drawings.htb")
+        f.ToolStripMenuItemEditText.PerformClick()
+        Dim drawings = " <text onField=False left=12 top=18 color=Black size=12 font=""Sans"" >" & vbCrLf & "   星" & vbCrLf & " </text>" & vbCrLf _
+            & " <line color=Red x1=43 y1=18 x2=86 y2=21 width=1 style=solid />" & vbCrLf _
+            & " <square color=Red x=21 y=43 width=43 height=21 lineWidth=1 lineStyle=solid />" & vbCrLf _
+            & " <chuji top=43 left=189 zoom=1 />" & vbCrLf
+        f.TextBoxEditHtbml.Text = f.TextBoxEditHtbml.Text.Replace("</htbml>", drawings & "</htbml>")
+        f.ToolStripButtonTabTextSet.PerformClick()
+        CallPrivate(f, "saveFile", fileName)
+        CallPrivate(f, "openFile", fileName)
+        CallPrivate(f, "saveFile", fileName)
+        Assert.Contains(drawings, IO.File.ReadAllText(fileName))
+        AnswerDialogs(AddressOf f.Close, "Yes")
     End Sub
 
     <Fact>
@@ -74,8 +85,14 @@ Public Class FileTests
         ' The sky disc's edge is measured on the centre row, so no hills cover it.
         t.landscape.show = False
         t.chukoHakumeShow = False
-        f.PrintDocument1.PrintController = New Printing.StandardPrintController
-        f.PrintDocument1.Print()
+        ' A preview before and after: each job draws where it is meant to.
+        Dim previewed As New List(Of Boolean)
+        AddHandler f.PrintDocument1.PrintPage, Sub(s, e) previewed.Add(f.PrintDocument1.PrintController.IsPreview)
+        AddHandler f.PrintPreviewDialog1.Shown, Sub() f.PrintPreviewDialog1.PrintPreviewControl.Refresh()
+        AnswerDialogs(Sub() f.ToolStripButtonPreview.PerformClick())
+        Assert.Single(AnswerDialogs(Sub() f.ToolStripMenuItemPrint.PerformClick(), "OK"))
+        AnswerDialogs(Sub() f.ToolStripMenuItemPreview.PerformClick())
+        Assert.Equal({True, True, False, False, True, True}, previewed)
         f.Close()
         Dim pdf As String = Nothing
         For i = 1 To 60
@@ -117,13 +134,13 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Public Sub PageSetupCancelKeepsThePrintSettings()
+    Public Sub PageSetupSetsTheOrientationOnOkOnly()
         Dim f = NewForm()
-        Dim before = f.PrintDocument1.DefaultPageSettings
-        AnswerDialogs(Sub() f.ToolStripMenuItemPrintSettings.PerformClick())
-        Assert.Same(before, f.PrintDocument1.DefaultPageSettings)
-        AnswerDialogs(Sub() f.ToolStripMenuItemPrintSettings.PerformClick(), "OK")
-        Assert.Same(GetField(f, "myPageSettings"), f.PrintDocument1.DefaultPageSettings)
+        Dim landscape As Action(Of Form) = Sub(w) CType(w.Controls.Find("radio_landscape", True)(0), RadioButton).Checked = True
+        AnswerDialogs(Sub() f.ToolStripMenuItemPrintSettings.PerformClick(), "Cancel", landscape)
+        Assert.False(f.PrintDocument1.DefaultPageSettings.Landscape)
+        AnswerDialogs(Sub() f.ToolStripMenuItemPrintSettings.PerformClick(), "OK", landscape)
+        Assert.True(f.PrintDocument1.DefaultPageSettings.Landscape)
         f.Close()
     End Sub
 

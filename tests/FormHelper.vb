@@ -41,16 +41,17 @@ Public Module FormHelper
 
     ''' <summary>
     ''' Runs action while a timer answers any modal window (message box, input box, dialog) that it
-    ''' opens, pressing the button whose text starts with answer, or closing the window. Returns the
-    ''' texts the closed windows showed.
+    ''' opens: fill, when given, sets the window's controls first; then the button whose text starts
+    ''' with answer is pressed, or the window closed. Returns the texts the closed windows showed.
     ''' </summary>
-    Public Function AnswerDialogs(ByVal action As Action, Optional ByVal answer As String = Nothing) As List(Of String)
+    Public Function AnswerDialogs(ByVal action As Action, Optional ByVal answer As String = Nothing, Optional ByVal fill As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
         Dim tm As New Timer With {.Interval = 200}
         AddHandler tm.Tick, Sub()
                                 For Each w As Form In Application.OpenForms.Cast(Of Form).ToArray
                                     If w.Modal Then
                                         seen.Add(w.Text & ":" & String.Join("|", AllTexts(w)) & "|" & CStr(w.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(w))) ' Mono paints a message box text itself
+                                        fill?.Invoke(w)
                                         Dim b As Button = AllControls(w).OfType(Of Button).FirstOrDefault(Function(x) answer IsNot Nothing AndAlso x.Text.StartsWith(answer))
                                         If b IsNot Nothing Then b.PerformClick() Else w.Close()
                                     End If

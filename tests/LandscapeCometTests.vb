@@ -85,6 +85,37 @@ Public Class LandscapeCometTests
         f.Close()
     End Sub
 
+    ''' <summary>New puts the built-in landscape back after an edited one was set.</summary>
+    <Fact>
+    Public Sub NewBringsBackTheBuiltInLandscape()
+        Dim f = NewForm()
+        Dim t = Tb(f)
+        Dim day = New Date(2024, 2, 1, 21, 0, 0)
+        f.DateTimePicker1.Value = day
+        f.ButtonDraw.PerformClick()
+        Dim builtIn = Render(t)
+        f.ToolStripMenuItemMountains.PerformClick()
+        DrawHill(f)
+        f.ToolStripButtonTabMountainsSet.PerformClick()
+        f.ToolStripButtonNew.PerformClick()
+        f.DateTimePicker1.Value = day
+        f.ButtonDraw.PerformClick()
+        SameImage(builtIn, Render(t))
+        f.Close()
+    End Sub
+
+    ''' <summary>Closing the editor without setting its points leaves nothing for Exit to ask about.</summary>
+    <Fact>
+    Public Sub LandscapeTabClosedWithNoIsNotAskedAboutAtExit()
+        Dim f = NewForm()
+        f.ToolStripMenuItemMountains.PerformClick()
+        DrawHill(f)
+        Assert.Single(AnswerDialogs(Sub() f.ToolStripButtonTabMountainClose.PerformClick(), "No"))
+        Assert.DoesNotContain(f.TabPageMountains, f.TabControlMain.TabPages.Cast(Of TabPage))
+        Assert.Empty(AnswerDialogs(Sub() f.ToolStripMenuItemExit.PerformClick()))
+        Assert.True(f.IsDisposed)
+    End Sub
+
     Private Shared Sub SameImage(ByVal a As Bitmap, ByVal b As Bitmap)
         For y = 0 To a.Height - 1 Step 5
             For x = 0 To a.Width - 1 Step 5
@@ -98,31 +129,25 @@ Public Class LandscapeCometTests
         Dim f = NewForm()
         Dim t = Tb(f)
         f.ComboBoxKen.SelectedIndex = f.ComboBoxKen.Items.IndexOf("東京都")
-        f.ComboBoxShi.SelectedIndex = f.ComboBoxShi.Items.IndexOf("東京都庁")
+        f.ComboBoxShi.SelectedIndex = f.ComboBoxShi.Items.IndexOf("新宿区")
         f.DateTimePicker2.Value = New Date(2020, 7, 20, 21, 0, 0)
         f.ToolStripMenuItemComet.PerformClick()
         Assert.Same(f.TabPageComet, f.TabControlMain.SelectedTab)
-        Dim oldName = t.comet.name
         Dim boxes = {f.TextBoxCometName, f.TextBoxCometTyear, f.TextBoxCometTmonth, f.TextBoxCometTday, f.TextBoxCometE, _
                      f.TextBoxCometQ, f.TextBoxCometPeri, f.TextBoxCometNode, f.TextBoxCometIncl, f.TextBoxCometTailL}
-        Dim values = {"NEOWISE", "2020", "7", "3.68", "0.99918", "0.29478", "37.278", "61.010", "x128.937", "0.1"}
+        Dim values = {"NEOWISE", "2020", "7", "3.68", "0.99918", "0.29478", "37.278", "61.010", "128.937", "0.1"}
         For i = 0 To 9
             boxes(i).Text = values(i)
         Next
-        ' One box that is not a number: a message, and nothing is set.
-        Dim msgs = AnswerDialogs(Sub() f.ButtonSetOrbital.PerformClick())
-        Assert.Single(msgs)
-        Assert.Equal(oldName, t.comet.name)
-        f.TextBoxCometIncl.Text = "128.937"
         f.ButtonSetOrbital.PerformClick()
         Assert.Equal("NEOWISE", f.LabelCometName.Text)
         Assert.Equal(2459034.18, t.comet.JDT, 2)
         Assert.Equal(t.comet.JDT.ToString, f.TextBoxCometJDT.Text)
-        ' 2020-07-20 12:00 UT, J2000: RA 9h34.6m, Dec +47.4 (Kepler orbit of these elements).
-        ' Comet.vb takes the JST clock as TT, 9 h late, giving 9h42.8m +47.2: hence 0.2 h.
+        ' 21:00 JST is 2020-07-20 12:00 UT, J2000: RA 9h34.6m, Dec +47.4 (Kepler orbit of these elements).
+        ' The JST clock taken as the comet's time, 9 h late, would give 9h42.8m +47.2.
         Render(t).Dispose()
-        Assert.InRange(t.comet.sekkei.ji, 9.577 - 0.2, 9.577 + 0.2)
-        Assert.InRange(t.comet.sekii.deg, 46.4, 48.4)
+        Assert.InRange(t.comet.sekkei.ji, 9.577 - 0.02, 9.577 + 0.02)
+        Assert.InRange(t.comet.sekii.deg, 47.3, 47.6)
         Assert.InRange(t.comet.chihei.kodoDo, 5, 20)
         Assert.InRange(t.comet.chihei.hoiJi, -3.5, -2)
         ' Reset puts the comet's elements back into the boxes; Close removes the tab.

@@ -43,17 +43,26 @@ Public Class SkyTests
         Assert.True(Sky.seiza.koses.koseChihei(6134).kodoDo < 0)
     End Sub
 
+    ''' <summary>Unticking a constellation takes its lines and name off the chart; ticking it again puts them back.</summary>
     <Fact>
-    Public Sub HiddenConstellationHidesItsNameAndUnknownNamesAreIgnored()
-        Dim s = Sky.seiza
-        s.aSeizaShowByName("オリオン座") = False
-        Assert.False(s.aSeizaShowByIndex(17))
-        Assert.True(s("オリオン座"))
-        s.aSeizaShowByName("オリオン座") = True
-        ' Star names are not constellations: Names draws them without the per-name check.
-        Assert.False(s("シリウス"))
-        s.aSeizaShowByName("no such") = False
-        Assert.Equal(0, s.getMaxTokyuKoseNumByName("no such"))
+    Public Sub UntickedConstellationIsNotDrawn()
+        Dim f = NewForm()
+        Dim t = Tb(f)
+        Dim differ = Function(a As Bitmap, b As Bitmap) Enumerable.Range(0, a.Height \ 2).Any(
+            Function(y) Enumerable.Range(0, a.Width \ 2).Any(Function(x) a.GetPixel(2 * x, 2 * y) <> b.GetPixel(2 * x, 2 * y)))
+        f.DateTimePicker1.Value = New Date(2024, 2, 1, 21, 0, 0)
+        f.ButtonDraw.PerformClick()
+        Dim shown = Render(t)
+        Assert.Equal("オリオン座", f.CheckBoxSeiza17.Text)
+        f.CheckBoxSeiza17.Checked = False
+        f.ButtonDraw.PerformClick()
+        Dim hidden = Render(t)
+        Assert.True(differ(shown, hidden))
+        f.CheckBoxSeiza17.Checked = True
+        f.ButtonDraw.PerformClick()
+        Dim again = Render(t)
+        Assert.False(differ(shown, again))
+        f.Close()
     End Sub
 
     <Fact>

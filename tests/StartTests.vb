@@ -46,19 +46,28 @@ Public Class StartTests
     <Fact>
     Public Sub ControlsShowAndGiveBackEverySetting()
         Dim f = NewForm()
-        Dim h As New Htbml
-        h.makeHtbmlText(Tb(f))
-        Dim text = h.htbmlText.Replace("catalog=yale", "catalog=hip_main").Replace("realShow=False", "realShow=True") _
+        f.ToolStripMenuItemEditText.PerformClick()
+        Dim text = f.TextBoxEditHtbml.Text.Replace("catalog=yale", "catalog=hip_main").Replace("realShow=False", "realShow=True") _
             .Replace("minmag=6", "minmag=8.5").Replace("style=solid", "style=dash").Replace("color=Navy", "color=#102030") _
             .Replace("show=True", "show=False").Replace("name=""オリオン座"" show=False", "name=""オリオン座"" show=True")
-        Dim edited As New Htbml
-        edited.setHtbml(text)
-        SetField(f, "myHtbml", edited)
-        CallPrivate(f, "applyHtbml")
+        f.TextBoxEditHtbml.Text = text
+        f.ToolStripButtonTabTextSet.PerformClick()
         Assert.True(f.RadioButtonHIP.Checked)
         Assert.True(f.RadioButtonMWay2.Checked)
-        h.makeHtbmlText(Tb(f))
-        Assert.Equal(text, h.htbmlText)
+        f.ToolStripMenuItemEditText.PerformClick()
+        Assert.Equal(text, f.TextBoxEditHtbml.Text)
+        f.Close()
+    End Sub
+
+    ''' <summary>A one-colour scheme sets every swatch, so a redraw keeps it for each body and name.</summary>
+    <Fact>
+    Public Sub ColourSchemeSurvivesRedraw()
+        Dim f = NewForm()
+        Dim t = Tb(f)
+        CallPrivate(f.CheckBoxWhiteBlack, "OnClick", EventArgs.Empty)
+        f.ButtonDraw.PerformClick()
+        Assert.Equal(Color.Black, t.mercury.color)
+        Assert.Equal(Color.Black, t.messiers.nameFontColor)
         f.Close()
     End Sub
 

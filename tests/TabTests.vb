@@ -41,27 +41,6 @@ Public Class TabTests
         Assert.Single(AnswerDialogs(AddressOf f.Close, "Yes"))
     End Sub
 
-    ' setParam applies entries as it reads them, so a stray tag after </htbml> or a bad date
-    ' would leave the chart half changed if the text were read straight into it.
-    <Theory>
-    <InlineData("</htbml>", "</htbml><x/>", "htbmlファイルではありません")>
-    <InlineData("gday=\S+", "gday=2001/13/45", "htbテキストが読み込めません")>
-    Public Sub SetRefusesABrokenTextAndLeavesTheChart(ByVal pattern As String, ByVal broken As String, ByVal message As String)
-        Dim f = NewForm()
-        Dim t = Tb(f)
-        Dim before = t.seiya.color
-        Dim day = t.gDayJST
-        f.ToolStripMenuItemEditText.PerformClick()
-        EditText(f, "(<field [^>]*color=)\S+", "$1DarkGreen")
-        EditText(f, pattern, broken)
-        Dim seen = AnswerDialogs(Sub() f.ToolStripButtonTabTextSet.PerformClick())
-        Assert.Contains(seen, Function(s) s.Contains(message))
-        Assert.Equal(before, t.seiya.color)
-        Assert.Equal(day, t.gDayJST)
-        Assert.Same(f.TabPageHtb, f.TabControlMain.SelectedTab)
-        AnswerDialogs(AddressOf f.Close, "Yes")
-    End Sub
-
     <Fact>
     Public Sub SavedTextOpensBackIntoTheEditorWithoutChangingTheChart()
         Dim f = NewForm()
