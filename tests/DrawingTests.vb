@@ -167,18 +167,7 @@ Public Class DrawingTests
         Assert.Contains(t.waku.otherTextSW, seen(0))
         ' Cancel changes nothing.
         Assert.False(t.waku.swTextShow)
-        Dim tm As New Timer With {.Interval = 200}
-        AddHandler tm.Tick, Sub()
-                                For Each w As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                    If w.Modal Then
-                                        w.Controls.OfType(Of TextBox).First.Text = "星見の会"
-                                        w.AcceptButton.PerformClick()
-                                    End If
-                                Next
-                            End Sub
-        tm.Start()
-        f.ToolStripMenuItemEStext.PerformClick()
-        tm.Stop()
+        AnswerDialogs(Sub() f.ToolStripMenuItemEStext.PerformClick(), "OK", Sub(w) w.Controls.OfType(Of TextBox).First.Text = "星見の会")
         Assert.Equal("星見の会", t.waku.otherTextSE)
         Assert.True(t.waku.esTextShow)
         Assert.True(f.CheckBoxEStextShow.Checked)
