@@ -82,7 +82,9 @@ Public Class FileTests
         Dim t = Tb(f)
         Dim outDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before = If(IO.Directory.Exists(outDir), IO.Directory.GetFiles(outDir, "*.pdf"), New String() {})
-        ' The sky disc's edge is measured on the centre row, so no hills cover it.
+        ' The sky disc's edge is measured on the centre row, so no hills cover it, on a night with no star or planet on it.
+        f.DateTimePicker1.Value = New Date(2024, 2, 1, 21, 0, 0)
+        f.ButtonDraw.PerformClick()
         t.landscape.show = False
         t.chukoHakumeShow = False
         ' A preview before and after: each job draws where it is meant to.
