@@ -627,6 +627,10 @@ Public Class Comet
                 End If
             Catch ex As Exception
             End Try
+            itr__myPen.Dispose()
+            itr__myBrush.Dispose()
+            myMatrix1.Dispose()
+            myMatrix2.Dispose()
 
         End If
     End Sub

@@ -28,6 +28,7 @@ Public Class DrawSeiyaText
         Dim matrxOld As New Drawing2D.Matrix
         Dim matrxNew As New Drawing2D.Matrix
         Dim myFont As Font
+        Dim myFontFamily As FontFamily
         Dim sf As New StringFormat
         Dim pf As New PointF
 
@@ -42,7 +43,8 @@ Public Class DrawSeiyaText
         ' The font size is in pixels and scales with zoom, so fontSize 10 at zoom 2 gives a 20 px
         ' font.
         sngFontSize = fontSize * zoom
-        myFont = New Font(New FontFamily(fontName), sngFontSize, FontStyle.Regular, GraphicsUnit.Pixel)
+        myFontFamily = New FontFamily(fontName)
+        myFont = New Font(myFontFamily, sngFontSize, FontStyle.Regular, GraphicsUnit.Pixel)
 
         Select Case formatType
             Case "R"
@@ -108,6 +110,7 @@ Public Class DrawSeiyaText
         ' replaces any transform already on g instead of adding to it.
         matrxNew.Reset()
         matrxNew.RotateAt(intZahyoD, pf, Drawing2D.MatrixOrder.Append) '(11)
+        matrxOld.Dispose()
         matrxOld = g.Transform '(11)
         g.Transform = matrxNew '(11)
 
@@ -126,6 +129,9 @@ Public Class DrawSeiyaText
         matrxNew.Dispose()
         matrxOld.Dispose()
         sf.Dispose()
+        br.Dispose()
+        myFont.Dispose()
+        myFontFamily.Dispose()
     End Sub
 
     ''' <summary>
@@ -147,6 +153,7 @@ Public Class DrawSeiyaText
         Dim matrxOld As New Drawing2D.Matrix
         Dim matrxNew As New Drawing2D.Matrix
         Dim myFont As Font
+        Dim myFontFamily As FontFamily
         Dim sf As New StringFormat
         Dim pf As New PointF
 
@@ -159,7 +166,8 @@ Public Class DrawSeiyaText
         Dim doubOffsetY As Double
 
         sngFontSize = fontSize * zoom
-        myFont = New Font(New FontFamily(fontName), sngFontSize, FontStyle.Regular, GraphicsUnit.Pixel)
+        myFontFamily = New FontFamily(fontName)
+        myFont = New Font(myFontFamily, sngFontSize, FontStyle.Regular, GraphicsUnit.Pixel)
 
         Select Case formatType
             Case "R"
@@ -232,6 +240,9 @@ Public Class DrawSeiyaText
         matrxNew.Dispose()
         matrxOld.Dispose()
         sf.Dispose()
+        br.Dispose()
+        myFont.Dispose()
+        myFontFamily.Dispose()
     End Sub
 
 End Class

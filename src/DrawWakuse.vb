@@ -34,6 +34,10 @@ Public Class DrawWakuse
         End If
 
         '----
+        p1.Dispose()
+        b1.Dispose()
+        b2.Dispose()
+        b3.Dispose()
     End Sub
 
     ''' <summary>
@@ -63,6 +67,7 @@ Public Class DrawWakuse
         m2.RotateAt(ang, p3, MatrixOrder.Append)
 
         '----
+        m1.Dispose()
         m1 = g.Transform
         ' Assigning replaces the whole transform rather than combining with it. The glyph
         ' therefore draws with this rotation alone, and the saved transform is restored before
@@ -111,6 +116,10 @@ Public Class DrawWakuse
         '----
         m2.Dispose()
         m1.Dispose()
+        p1.Dispose()
+        p2.Dispose()
+        b1.Dispose()
+        b2.Dispose()
         '----
 
     End Sub
@@ -141,6 +150,7 @@ Public Class DrawWakuse
         m2.RotateAt(ang, p3, MatrixOrder.Append)
 
         '----
+        m1.Dispose()
         m1 = g.Transform
         g.Transform() = m2
 
@@ -223,6 +233,10 @@ Public Class DrawWakuse
         '----
         m2.Dispose()
         m1.Dispose()
+        p1.Dispose()
+        p2.Dispose()
+        b1.Dispose()
+        b2.Dispose()
         '----
 
     End Sub
@@ -252,6 +266,7 @@ Public Class DrawWakuse
         m2.RotateAt(ang, p3, MatrixOrder.Append)
 
         '----
+        m1.Dispose()
         m1 = g.Transform
         g.Transform() = m2
 
@@ -316,6 +331,11 @@ Public Class DrawWakuse
         '----
         m2.Dispose()
         m1.Dispose()
+        p1.Dispose()
+        p2.Dispose()
+        b1.Dispose()
+        b2.Dispose()
+        b3.Dispose()
         '----
 
     End Sub
@@ -344,6 +364,7 @@ Public Class DrawWakuse
         m2.RotateAt(ang, p3, MatrixOrder.Append)
 
         '----
+        m1.Dispose()
         m1 = g.Transform
         g.Transform() = m2
 
@@ -390,6 +411,10 @@ Public Class DrawWakuse
         '----
         m2.Dispose()
         m1.Dispose()
+        p1.Dispose()
+        p2.Dispose()
+        b1.Dispose()
+        b2.Dispose()
         '----
 
     End Sub

@@ -270,6 +270,12 @@ Partial Public Class Koses
                 End If
             End If
         Next
+        pen2.Dispose()
+        brushBasic.Dispose()
+        brush192.Dispose()
+        brush128.Dispose()
+        brush64.Dispose()
+        brush32.Dispose()
 
     End Sub
 
@@ -370,6 +376,9 @@ Partial Public Class Koses
         Else
             s.drawText(intNum.ToString, tc, Me.numFontSize, Me.numFontName, wariba, r0, chihei, g, zoom)
         End If
+        frFont.Dispose()
+        fFontb.Dispose()
+        kFontb.Dispose()
     End Sub
 
     ''' <summary>

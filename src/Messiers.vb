@@ -182,6 +182,9 @@ Public Class Messiers
 
         myMatrix2.Dispose()
         myMatrix.Dispose()
+        myPen.Dispose()
+        myBrush.Dispose()
+        myFont.Dispose()
     End Sub
 
     ''' <summary>
@@ -300,6 +303,8 @@ Public Class Messiers
                 g.DrawEllipse(myPen, X2 - tmpR, y - tmpR, tmpR * 2, tmpR * 2)
 
         End Select
+        myPen.Dispose()
+        drg.Dispose()
 
 
     End Sub

@@ -532,6 +532,18 @@ Public Class Moon
             g.DrawPolygon(pn, p)
 
         End If
+        gpath.Dispose()
+        pk.Dispose()
+        pkd.Dispose()
+        pkk2.Dispose()
+        pb.Dispose()
+        pw.Dispose()
+        bk.Dispose()
+        bkk2.Dispose()
+        bkd.Dispose()
+        bw.Dispose()
+        bk2.Dispose()
+        bkd2.Dispose()
 
     End Sub
 

@@ -280,6 +280,8 @@ Public Class Seiya
             g.FillPie(brush, x, y, d, d, startA, sweepA)
             g.DrawPie(Pens.Black, x, y, d, d, startA, sweepA)
             g.DrawEllipse(Drawing.Pens.Black, x0, y0, d2, d2)
+            brush.Dispose()
+            pen.Dispose()
             Exit Sub
 
         ElseIf sun.kodo > -5 And sun.kodo < 10 And bolChukoHakumeShow Then
@@ -292,6 +294,7 @@ Public Class Seiya
             ' Reached only when the sun is at 10 or higher.
             brush = New System.Drawing.SolidBrush(clrColorChuko)
             g.FillPie(brush, x, y, d, d, startA, sweepA)
+            brush.Dispose()
 
         ElseIf sun.kodo >= -18 And bolChukoHakumeShow Then
             ' Covers sun altitudes from -18 up to -5. For example, d 600 gives 600 - 66.7, rounded
@@ -307,9 +310,11 @@ Public Class Seiya
         Else
             brush = New System.Drawing.SolidBrush(clrColor)
             g.FillPie(brush, x, y, d, d, startA, sweepA)
+            brush.Dispose()
         End If
         ' On every non-white path the ring uses the disk color clrColor.
         g.DrawEllipse(pen, x0, y0, d2, d2)
+        pen.Dispose()
 
     End Sub
 
@@ -356,6 +361,7 @@ Public Class Seiya
 
             g.DrawLine(pen, x1, y1, x2, y2)
         Next
+        pen.Dispose()
 
     End Sub
 
@@ -388,6 +394,7 @@ Public Class Seiya
             g.DrawArc(pen, x, y, d, d, startA, sweepA)
 
         Next r
+        pen.Dispose()
     End Sub
 
     Public Sub drawKirikomi(ByVal g As Graphics, ByVal zoom As Double)

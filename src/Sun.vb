@@ -226,7 +226,9 @@ Public Class Sun
         ' Below 10 degrees of kodo, the setting color (when enabled) replaces the normal color for
         ' every shape drawn after this point.
         If kodo < 10 And bolSettingColorShow Then
+            brush.Dispose()
             brush = brushSet
+            pen.Dispose()
             pen = penSet
         End If
 
@@ -246,6 +248,8 @@ Public Class Sun
                     intZahyoY - intZuRyo, _
                     intZuRyo * 2, _
                     intZuRyo * 2)
+                    matrxNew.Dispose()
+                    matrxOld.Dispose()
                     Exit Sub
                 End If
 
@@ -272,6 +276,7 @@ Public Class Sun
 
                     matrxNew.Reset()
                     matrxNew.RotateAt(intDirectionD, pfZahyo, Drawing2D.MatrixOrder.Append) '(11)
+                    matrxOld.Dispose()
                     matrxOld = g.Transform '(11)
                     g.Transform = matrxNew '(11)
 
@@ -330,6 +335,12 @@ Public Class Sun
                 intZuRyo * 2)
             End If
         End If
+        penSet.Dispose()
+        brushSet.Dispose()
+        pen.Dispose()
+        brush.Dispose()
+        matrxNew.Dispose()
+        matrxOld.Dispose()
     End Sub
     ''' <summary>
     ''' Shallow copy: the clone shares myYuyake, myZahyo and the pSsi and pSsk arrays with the

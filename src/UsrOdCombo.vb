@@ -88,6 +88,7 @@ Public Class UsrOdCombo
         End If
         e.Graphics.DrawLine(Pens.Aqua, theX + 50, theY + 6, theX + 100, theY + 6)
         e.DrawFocusRectangle()
+        solidBrush2.Dispose()
     End Sub
 
 End Class

@@ -390,6 +390,12 @@ Public Class Wakuse
             End If
 
         End If
+        mypenColor.Dispose()
+        myBrushColor.Dispose()
+        myBrushColor75.Dispose()
+        myBrushColor50.Dispose()
+        myBrushColor25.Dispose()
+        myBrushColor12.Dispose()
 
     End Sub
 

@@ -63,6 +63,7 @@ Public Class kogai
             xm0 = CInt(x1 + (r1 - rg) / 2 / gNum * i)
             ym0 = CInt(y1 + (r1 - rg) / 2 / gNum * i)
             g.FillPie(myBrush, xm0, ym0, r0, r0, s, e)
+            myBrush.Dispose()
         Next
     End Sub
 
@@ -77,6 +78,7 @@ Public Class kogai
             myBrush = New SolidBrush(getGradationColor(c, gNum)(i))
             r0 = CInt(r1 - (r1 - rg) / gNum * i)
             g.FillEllipse(myBrush, x1 - r0, y1 - r0, r0 * 2, r0 * 2)
+            myBrush.Dispose()
         Next
     End Sub
 

@@ -107,6 +107,7 @@ Public Class yuyake
             myY = CInt(y1 + ((r1 - rg) / 2) / n * i)
 
             g.FillPie(myBrush, myX, myY, myR, myR, s, e)
+            myBrush.Dispose()
         Next
 
 
@@ -134,6 +135,7 @@ Public Class yuyake
             myBrush = New SolidBrush(getGradationColor(c1, c2, n)(i))
             myR = CInt(r1 - (r1 - rg) / n * i)
             g.FillEllipse(myBrush, x1 - myR, y1 - myR, myR * 2, myR * 2)
+            myBrush.Dispose()
         Next
     End Sub
 End Class
