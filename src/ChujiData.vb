@@ -685,10 +685,11 @@ Public Class UserSquares
                 h = myUserSquares(i).height * zoom
 
                 g.DrawRectangle(pn, x, y, w, h)
+                pn.Dispose()
             Next i
         End With
     End Sub
-    Public Function Clone() As UserLines
+    Public Function Clone() As UserSquares
         Return Me.MemberwiseClone
     End Function
 
@@ -928,6 +929,8 @@ Public Class UserTexts
                 g.DrawString(myString, ff, a, x, y)
 
             End If
+            a.Dispose()
+            ff.Dispose()
 
         Next
 

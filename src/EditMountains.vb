@@ -206,9 +206,10 @@ Public Class EditMountains
                 If (myPoints(i).kodoDo = 0) Then
                     flg = False
                     g.DrawRectangle(pen1, CInt(newX) - 3, CInt(newY) - 3, 6, 6)
-                    ' The first vertex is repeated to close the polygon, then the buffer restarts
-                    ' for the next outline.
+                    ' The first vertex is repeated to close the polygon, the buffer is trimmed to
+                    ' this outline, then it restarts for the next outline.
                     pointAreye(arrPointIndex) = pointAreye(0)
+                    ReDim Preserve pointAreye(arrPointIndex)
                     g.FillPolygon(penStage, pointAreye)
                     arrPointIndex = 0
                     ReDim pointAreye(600)
@@ -293,6 +294,14 @@ Public Class EditMountains
             ' Labels are right-aligned to x = jiW/2 so they sit left of the first vertical line.
             g.DrawString((i * 10).ToString() & "°", font, brushWhaite, New Point(jiW / 2, y1), drawFormat)
         Next
+        penBlack.Dispose()
+        penLine.Dispose()
+        brushWhaite.Dispose()
+        brushForColorPoint.Dispose()
+        brushFoeColorHoshiPoint.Dispose()
+        gradation2.Dispose()
+        font.Dispose()
+        drawFormat.Dispose()
     End Sub
 
 End Class

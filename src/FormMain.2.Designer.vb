@@ -112,7 +112,7 @@ Partial Class FormMain
 		'ToolStripButtonTabWebBack
 		'
 		Me.ToolStripButtonTabWebBack.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-		Me.ToolStripButtonTabWebBack.Image = My.Resources.Resources.btn_ie_fw
+		Me.ToolStripButtonTabWebBack.Image = My.Resources.Resources.btn_ie_bk
 		Me.ToolStripButtonTabWebBack.ImageTransparentColor = System.Drawing.Color.Magenta
 		Me.ToolStripButtonTabWebBack.Name = "ToolStripButtonTabWebBack"
 		Me.ToolStripButtonTabWebBack.Size = New System.Drawing.Size(23, 22)
@@ -121,7 +121,7 @@ Partial Class FormMain
 		'ToolStripButtonTabWebFoward
 		'
 		Me.ToolStripButtonTabWebFoward.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-		Me.ToolStripButtonTabWebFoward.Image = My.Resources.Resources.btn_ie_bk
+		Me.ToolStripButtonTabWebFoward.Image = My.Resources.Resources.btn_ie_fw
 		Me.ToolStripButtonTabWebFoward.ImageTransparentColor = System.Drawing.Color.Magenta
 		Me.ToolStripButtonTabWebFoward.Name = "ToolStripButtonTabWebFoward"
 		Me.ToolStripButtonTabWebFoward.Size = New System.Drawing.Size(23, 22)

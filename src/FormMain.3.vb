@@ -235,7 +235,7 @@ Partial Public Class FormMain
                 UsrConColor2SpectrumA.color2 = ColorDialog1.Color
                 UsrConColor2SpectrumA.selectedColor = ColorDialog1.Color
             Else
-                UsrConColor2SpectrumA.selectedIndex = UsrConColorComet.prevIndex
+                UsrConColor2SpectrumA.selectedIndex = UsrConColor2SpectrumA.prevIndex
             End If
         End If
     End Sub
@@ -253,7 +253,7 @@ Partial Public Class FormMain
                 UsrConColor2SpectrumB.color2 = ColorDialog1.Color
                 UsrConColor2SpectrumB.selectedColor = ColorDialog1.Color
             Else
-                UsrConColor2SpectrumB.selectedIndex = UsrConColorComet.prevIndex
+                UsrConColor2SpectrumB.selectedIndex = UsrConColor2SpectrumB.prevIndex
             End If
         End If
     End Sub
@@ -271,7 +271,7 @@ Partial Public Class FormMain
                 UsrConColor2SpectrumF.color2 = ColorDialog1.Color
                 UsrConColor2SpectrumF.selectedColor = ColorDialog1.Color
             Else
-                UsrConColor2SpectrumF.selectedIndex = UsrConColorComet.prevIndex
+                UsrConColor2SpectrumF.selectedIndex = UsrConColor2SpectrumF.prevIndex
             End If
         End If
     End Sub
@@ -289,7 +289,7 @@ Partial Public Class FormMain
                 UsrConColor2SpectrumG.color2 = ColorDialog1.Color
                 UsrConColor2SpectrumG.selectedColor = ColorDialog1.Color
             Else
-                UsrConColor2SpectrumG.selectedIndex = UsrConColorComet.prevIndex
+                UsrConColor2SpectrumG.selectedIndex = UsrConColor2SpectrumG.prevIndex
             End If
         End If
     End Sub
@@ -307,7 +307,7 @@ Partial Public Class FormMain
                 UsrConColor2SpectrumK.color2 = ColorDialog1.Color
                 UsrConColor2SpectrumK.selectedColor = ColorDialog1.Color
             Else
-                UsrConColor2SpectrumK.selectedIndex = UsrConColorComet.prevIndex
+                UsrConColor2SpectrumK.selectedIndex = UsrConColor2SpectrumK.prevIndex
             End If
         End If
     End Sub
@@ -325,7 +325,7 @@ Partial Public Class FormMain
                 UsrConColor2SpectrumM.color2 = ColorDialog1.Color
                 UsrConColor2SpectrumM.selectedColor = ColorDialog1.Color
             Else
-                UsrConColor2SpectrumM.selectedIndex = UsrConColorComet.prevIndex
+                UsrConColor2SpectrumM.selectedIndex = UsrConColor2SpectrumM.prevIndex
             End If
         End If
     End Sub
@@ -343,7 +343,7 @@ Partial Public Class FormMain
                 UsrConColor2SpectrumO.color2 = ColorDialog1.Color
                 UsrConColor2SpectrumO.selectedColor = ColorDialog1.Color
             Else
-                UsrConColor2SpectrumO.selectedIndex = UsrConColorComet.prevIndex
+                UsrConColor2SpectrumO.selectedIndex = UsrConColor2SpectrumO.prevIndex
             End If
         End If
     End Sub

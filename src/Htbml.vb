@@ -559,9 +559,9 @@ Public Class Htbml
         indexNumber3 = 1
         seizaNameIndex = 1
 
-        ' The loop reads entries 0 through 1000, so the array from getHtbml needs at least 1001
-        ' elements. Empty or Nothing entries leave elemName as "" and match no case.
-        For i = 0 To 1000
+        ' The loop reads every entry of the array from getHtbml. Empty or Nothing entries leave
+        ' elemName as "" and match no case.
+        For i = 0 To aLine.GetUpperBound(0)
             elemName = ""
             attrName = ""
             attrValue = ""
@@ -1542,9 +1542,7 @@ Public Class Htbml
                         Case "x2"
                             userLine(indexNumber).x2 = Val(attrValue) * mmToPx
                         Case "y2"
-                            ' y2 is rounded to a whole pixel with CInt, while x1, y1 and x2 keep
-                            ' the fraction from Val.
-                            userLine(indexNumber).y2 = CInt(Val(attrValue) * mmToPx)
+                            userLine(indexNumber).y2 = Val(attrValue) * mmToPx
                         Case "color"
                             userLine(indexNumber).color = getColor(attrValue)
                         Case "width"

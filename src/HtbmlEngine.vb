@@ -4,7 +4,9 @@ Public Class HtbmlEngine
     Public Function getHtbml(ByVal htbml As String) As String()
         ' Results start at index 1 and end at the first Nothing entry. Callers, including the
         ' recursive call below, read them that way.
-        Dim htbmls(1000) As String, htbmlchilds(1000) As String
+        ' Every entry takes at least one character of the text, so Len + 1 slots always leave a
+        ' Nothing after the last entry.
+        Dim htbmls(Len(htbml) + 1) As String, htbmlchilds(1000) As String
         Dim iLine As Integer, iLink As Integer
         Dim strLine As String, strLink As String, strCol As String
         Dim strValue As String, strContent As String, strHtbmlPattern As String
@@ -15,8 +17,8 @@ Public Class HtbmlEngine
         Dim startTag As String = "<\s*(?<1>[^\s<>/]*)(?:\s+(?<2>[^\s<>][^<>]*[^\s<>])|\s*)" ' 開始タグ
 
         ' Group 4 is the text and group 3 is the nested markup. The closing tag must repeat the
-        ' element name through \1.
-        Dim Contents As String = "\s*>\s*(?:(?<4>[^<>]*\S)|(?<4>[^<>]*)(?<3><.*>)[^<>]*)\s*</\s*\1\s*>" ' 終了タグ
+        ' element name through \1; group 3 stops at the first one, so siblings of one name stay apart.
+        Dim Contents As String = "\s*>\s*(?:(?<4>[^<>]*\S)|(?<4>[^<>]*)(?<3><.*?>)[^<>]*)\s*</\s*\1\s*>" ' 終了タグ
         Dim nocontents As String = "\s*/>" ' 空要素
         strHtbmlPattern = startTag & "(?:" & Contents & "|" & nocontents & ")"
         ' 正規表現RegexOptions.IgnoreCaseオプション: 大文字と小文字を無視するように指定

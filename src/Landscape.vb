@@ -74,7 +74,7 @@ Public Class Landscape
             Input(myFileNum, slpRight) 'header読み飛ばし
             Do Until EOF(myFileNum) = True
                 i = i + 1
-                If i > 600 Then Exit Do
+                If i > 600 Then i = 600 : Exit Do
                 Input(myFileNum, str1)
                 Input(myFileNum, str2)
                 ' Val gives 0 for text that does not start with a number, so an unreadable
@@ -85,6 +85,7 @@ Public Class Landscape
             intPointsNum = i 'データ数
             FileClose(myFileNum)
         Catch ex As Exception
+            FileClose(myFileNum)
             'Landscapeファイルがなければ、author設定
             lines = My.Resources.LANDSCAPE.Split(New Char() {CChar(vbCrLf)})
             '#destを減らして、最後の改行を無視している
@@ -100,9 +101,9 @@ Public Class Landscape
             intPointsNum = lastLineIndex
         End Try
 
-        ' This count is what reset restores.
+        ' This count and a copy of these points are what reset restores.
         intDefaultPointsNum = intPointsNum
-        myDefaultPoints = myPoints
+        myDefaultPoints = CType(myPoints.Clone, Tenmon.strcChiheiZahyo())
         clrColor = Color.Black
         intWidth = 1
         intStyle = 0
@@ -213,7 +214,7 @@ Public Class Landscape
 
     Public Sub reset()
         intPointsNum = intDefaultPointsNum
-        myPoints = myDefaultPoints
+        myPoints = CType(myDefaultPoints.Clone, Tenmon.strcChiheiZahyo())
     End Sub
 
     ''' <summary>
@@ -255,7 +256,7 @@ Public Class Landscape
             Input(myFileNum, slpRight) 'header読み飛ばし
             Do Until EOF(myFileNum) = True
                 i = i + 1
-                If i > 200 Then Exit Do
+                If i > 200 Then i = 200 : Exit Do
                 Input(myFileNum, str1)
                 Input(myFileNum, str2)
                 myPoints(i).hoiJi = Val(str1)
@@ -264,6 +265,7 @@ Public Class Landscape
             intPointsNum = i 'データ数
             FileClose(myFileNum)
         Catch ex As Exception
+            FileClose(myFileNum)
             bolShow = False
         End Try
 
@@ -413,6 +415,12 @@ Public Class Landscape
             End If
             j = j + 1
         Next
+        myPen.Dispose()
+        mySolidBrush.Dispose()
+        myHatchBrush1.Dispose()
+        myHatchBrush2.Dispose()
+        myHatchBrush3.Dispose()
+        myHatchBrush4.Dispose()
 
     End Sub
 

@@ -196,6 +196,7 @@ Public Class Locations
             h(intKenNumNew, 0).shi = Str(iShi)
             FileClose(ifno)
         Catch e As Exception
+            FileClose(ifno)
             ' Splitting on vbCr alone leaves any line feed at the start of the next line. Val
             ' skips line feeds, so the prefecture number still parses.
             strLines = My.Resources.SHICHOSON.Split(vbCr)

@@ -106,13 +106,14 @@ Public Class Ryuseguns
         l = myArray.GetUpperBound(0) - 1
         For j = 1 To l
             myArray2 = myArray(j).Split(",")
+            strY = gDayJST.Year.ToString
             h = CInt(Val(myArray2(0)))
             Me.myRyuseguns(h) = New ARyusegun
 
             Me.myRyuseguns(h).name = myArray2(1)
 
             ' Fields 2 and 3 are MMDD. A start month later than the end month, as with 1228 and
-            ' 0112, moves the end date into the next year.
+            ' 0112, moves this row's end date into the next year.
             Me.myRyuseguns(h).startDay = DateTime.Parse(strY & "/" & myArray2(2).Substring(0, 2) & "/" & myArray2(2).Substring(2, 2))
             If (Integer.Parse(myArray2(2).Substring(0, 2)) > Integer.Parse(myArray2(3).Substring(0, 2))) Then
                 strY = (Integer.Parse(strY) + 1).ToString
@@ -227,7 +228,7 @@ Public Class Ryuseguns
                 End If
                 Me.myRyuseguns(j).endDay = DateTime.Parse(strY & "/" & strS & "/" & strD)
                 ' A shower running over the new year that is still on in January began the year before.
-                If MyBase.gDayJST <= myRyuseguns(j).endDay.AddYears(-1) Then
+                If MyBase.gDayJST.Date <= myRyuseguns(j).endDay.AddYears(-1) Then
                     myRyuseguns(j).startDay = myRyuseguns(j).startDay.AddYears(-1)
                     myRyuseguns(j).endDay = myRyuseguns(j).endDay.AddYears(-1)
                 End If
@@ -285,7 +286,7 @@ Public Class Ryuseguns
         For j = 1 To starsNum
 
 
-            If (myRyuseguns(j).startDay <= Me.gDayJST And Me.gDayJST <= myRyuseguns(j).endDay) Then
+            If (myRyuseguns(j).startDay <= Me.gDayJST And Me.gDayJST.Date <= myRyuseguns(j).endDay) Then
 
                 If Me.ryusegunChihei(j).kodoDo > 0 Then
                     x = Me.zahyo.toTongariZahyo1(Me.ryusegunChihei(j)).x
@@ -304,6 +305,7 @@ Public Class Ryuseguns
                     gm2.RotateAt(CSng(myTh), px, Drawing2D.MatrixOrder.Append)
                     ' The caller's transform is saved and then replaced outright, not combined,
                     ' while the spokes are drawn. It is restored after the loop.
+                    gm.Dispose()
                     gm = g.Transform
                     g.Transform = gm2
 
@@ -351,6 +353,7 @@ Public Class Ryuseguns
         Next
         gm2.Dispose()
         gm.Dispose()
+        pn.Dispose()
 
     End Sub
 

@@ -35,11 +35,11 @@ Public Class AUserLine
             pntP2.X = value
         End Set
     End Property
-    Public Property y2() As Integer
+    Public Property y2() As Single
         Get
             Return pntP2.Y
         End Get
-        Set(ByVal value As Integer)
+        Set(ByVal value As Single)
             pntP2.Y = value
         End Set
     End Property
@@ -192,6 +192,9 @@ Public Class UserLines
             y2 = myUserLines(i).p2.Y * zoom + (myZahyo.Y0 - myZahyo.paperHeight / 2.0) * zoom
 
             g.DrawLine(pen, x1, y1, x2, y2)
+            pen.Dispose()
+            arrowHead1.Dispose()
+            arrowHead2.Dispose()
         Next i
 
     End Sub

@@ -386,6 +386,8 @@ Public Class Waku
         Else
             g.FillPie(myBrush, x, y, width, height, dblSou, dblHou)
         End If
+        myBrush.Dispose()
+        myPen.Dispose()
 
     End Sub
     ''' <summary>
@@ -429,6 +431,8 @@ Public Class Waku
             'NSEW end
 
         End If
+        myPen.Dispose()
+        myBrush.Dispose()
 
     End Sub
     ''' <summary>
@@ -520,10 +524,11 @@ Public Class Waku
         If bolKiritoriShow Then
             y = -0.5 - (90 * myZahyo.wakuWidth / myZahyo.seiyaR)
             ' The text is split at Int(size / 2). With a length of 16, str2 holds the first 8
-            ' characters and str1 the last 8. An empty text draws nothing.
+            ' characters and str1 the last 8; with 17, str1 also holds the middle one. An empty
+            ' text draws nothing.
             size = strKiritoriText.Length
             str1 = strKiritoriText.Substring(Int(size / 2))
-            str2 = strKiritoriText.Substring(0, size - Int(size / 2))
+            str2 = strKiritoriText.Substring(0, Int(size / 2))
             With chiheiPoint
                 .setValue(0, y)
                 ' The first half is drawn backward so it ends at the point and the second half
@@ -630,6 +635,7 @@ Public Class Waku
             g.Transform = matrix2
             g.DrawString(str, fnt, drawBrush, x, y, fmt_1)
             g.Transform = matrix
+            matrix.Dispose()
             ' The advance uses the font em size, not the measured glyph width. A "." leaves 0.4 of
             ' it, so a font size of 10 gives a gap of 4 after a period.
             sizeStr = fnt.Size
@@ -643,6 +649,8 @@ Public Class Waku
 
         matrix2.Dispose()
         fmt_1.Dispose()
+        fnt.Dispose()
+        drawBrush.Dispose()
         ' One more advance after the last character so the returned hour leaves a gap before any
         ' following text.
         chiheiTmpPoint.hoiJi += stp * sizeStr / zoom * 24 * 360 / (360 - myZahyo.noriDo) / (2 * Math.PI * myZahyo.seiyaR * (90 - chihei.kodoDo) / 90)

@@ -275,6 +275,9 @@ Public Class Tenmon
         'まず月について求める
         For i = 1 To 12
             dblTmpKoke = getTaiyoKoke2(intYear, i, 1, 0, 0, 0)
+            ' Taken within 180° of dblKoke here and in the loops below, so the 360-to-0 wrap does
+            ' not count as passing it.
+            dblTmpKoke = dblKoke + (dblTmpKoke - dblKoke + 540) Mod 360 - 180
 
             ' On January 1 the longitude is about 280°. Smaller targets only match after a month
             ' below dblKoke has been seen, and bolFlg stops the loop breaking on January.
@@ -290,6 +293,7 @@ Public Class Tenmon
         For i = 1 To 31
             ' Day 31 of a shorter month is still computed, as the next day.
             dblTmpKoke = getTaiyoKoke2(intYear, j, i, 0, 0, 0)
+            dblTmpKoke = dblKoke + (dblTmpKoke - dblKoke + 540) Mod 360 - 180
             If (dblTmpKoke > dblKoke) Then
                 Exit For
             End If
@@ -301,6 +305,7 @@ Public Class Tenmon
         'つづいて時について求める
         For i = 0 To 23
             dblTmpKoke = getTaiyoKoke2(intYear, j, k, i, 0, 0)
+            dblTmpKoke = dblKoke + (dblTmpKoke - dblKoke + 540) Mod 360 - 180
             If (dblTmpKoke > dblKoke) Then
                 Exit For
             End If
@@ -310,6 +315,7 @@ Public Class Tenmon
         'つづいて分について求める
         For i = 0 To 59
             dblTmpKoke = getTaiyoKoke2(intYear, j, k, l, i, 0)
+            dblTmpKoke = dblKoke + (dblTmpKoke - dblKoke + 540) Mod 360 - 180
             If (dblTmpKoke > dblKoke) Then
                 Exit For
             End If
@@ -448,10 +454,10 @@ Public Class Tenmon
         Dim intHour As Integer
 
         intHour = Math.Floor((jdrFr * 24))
-        ' Minutes are rounded to the nearest value, not truncated.
+        ' Minutes are rounded to the nearest value, not truncated; 60 carries into the hour.
         Dim intMin As Integer = Math.Floor((((jdrFr * 24) - intHour) * 60 + 0.5))
         ' Date.Parse follows the current culture's date order.
-        Return Date.Parse(intYear.ToString & "/" & intMon.ToString & "/" & intDay.ToString & " " & intHour.ToString & ":" & intMin.ToString)
+        Return Date.Parse(intYear.ToString & "/" & intMon.ToString & "/" & intDay.ToString & " " & intHour.ToString & ":0").AddMinutes(intMin)
     End Function
 
 End Class

@@ -68,6 +68,9 @@ Public Class UsrConColor
                     RadioButton4.Checked = True
 
                 Case clrColor5
+                    ' Slot 5 reacts only to Click, so the indexes are moved here.
+                    intPrevIndex = intSelectedIndex
+                    intSelectedIndex = 5
                     RadioButton5.Checked = True
 
                 Case Else
@@ -111,6 +114,8 @@ Public Class UsrConColor
                     RadioButton4.Checked = True
 
                 Case 5
+                    ' Slot 5 reacts only to Click, so its color is taken here.
+                    clrSelectedColor = clrColor5
                     RadioButton5.Checked = True
             End Select
         End Set

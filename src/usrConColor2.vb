@@ -51,6 +51,9 @@ Public Class UsrConColor2
                     RadioButton1.Checked = True
 
                 Case clrColor2
+                    ' Slot 2 reacts only to Click, so the indexes are moved here.
+                    intPrevIndex = intSelectedIndex
+                    intSelectedIndex = 2
                     RadioButton2.Checked = True
 
                 Case Else
@@ -83,7 +86,8 @@ Public Class UsrConColor2
                     RadioButton1.Checked = True
 
                 Case 2
-                    ' Checking slot 2 from here raises no ColorSelected.
+                    ' Checking slot 2 from here raises no ColorSelected, so its color is taken here.
+                    clrSelectedColor = clrColor2
                     RadioButton2.Checked = True
 
             End Select

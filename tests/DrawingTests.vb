@@ -56,6 +56,7 @@ Public Class DrawingTests
         Dim s = t.userSquares(1)
         Assert.InRange(s.x, 146, 150.4) : Assert.InRange(s.y, 96, 100.4)
         Assert.InRange(s.width, 46, 50.4) : Assert.InRange(s.height, 46, 50.4)
+        Assert.IsType(Of UserSquares)(t.userSquares.Clone)
         f.Close()
     End Sub
 
@@ -152,6 +153,24 @@ Public Class DrawingTests
         Mouse(f, "MouseUp", 250, 30)
         f.ToolStripButtonUndo.PerformClick()
         Assert.Equal(before, screen())
+        f.Close()
+    End Sub
+
+    ''' <summary>The cut-line text is halved around its centre: a one-character text is drawn once, half the ink of two.</summary>
+    <Fact>
+    Public Sub CutLineTextDrawsEachCharacterOnce()
+        Dim f = NewForm()
+        Dim t = Tb(f)
+        t.waku.kiritoriText = ""
+        Dim blank = Render(t)
+        Dim ink = Function(text As String)
+                      t.waku.kiritoriText = text
+                      Dim bmp = Render(t)
+                      Return Enumerable.Range(0, bmp.Height).Sum(Function(y) Enumerable.Range(0, bmp.Width).Count(Function(x) bmp.GetPixel(x, y) <> blank.GetPixel(x, y)))
+                  End Function
+        Dim one = ink("■")
+        Dim two = ink("■■")
+        Assert.InRange(one, two * 0.3, two * 0.7)
         f.Close()
     End Sub
 

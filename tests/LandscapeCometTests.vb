@@ -33,6 +33,8 @@ Public Class LandscapeCometTests
         Using bmp As New Bitmap(2000, 300)
             f.PictureBoxMountains.DrawToBitmap(bmp, New Rectangle(0, 0, 2000, 300))
             Assert.Equal(Color.DarkGreen.ToArgb, bmp.GetPixel(600, 250).ToArgb)
+            ' Nothing outside the hill is filled, up to the top-left corner.
+            Assert.DoesNotContain(Enumerable.Range(0, 520 * 280), Function(i) bmp.GetPixel(i Mod 520, i \ 520).ToArgb = Color.DarkGreen.ToArgb)
         End Using
         SetField(f, "F_DrawMountains", False)
         f.Close()
@@ -94,6 +96,17 @@ Public Class LandscapeCometTests
         f.DateTimePicker1.Value = day
         f.ButtonDraw.PerformClick()
         Dim builtIn = Render(t)
+        ' A landscape read from a file, as an opened htb's <landscape file=...> reads it, gives way
+        ' to the built-in one, at the first New and at the next.
+        Dim hill = IO.Path.Combine(IO.Path.GetTempPath(), "h11hill.txt")
+        IO.File.WriteAllText(hill, "#hill" & vbCrLf & "-6,0" & vbCrLf & "-5,20" & vbCrLf & "-4,0" & vbCrLf)
+        For i = 1 To 2
+            t.landscape.setDataFromFile(IO.Path.GetTempPath(), hill)
+            f.ToolStripButtonNew.PerformClick()
+            f.DateTimePicker1.Value = day
+            f.ButtonDraw.PerformClick()
+            SameImage(builtIn, Render(t))
+        Next
         f.ToolStripMenuItemMountains.PerformClick()
         DrawHill(f)
         f.ToolStripButtonTabMountainsSet.PerformClick()
@@ -102,6 +115,23 @@ Public Class LandscapeCometTests
         f.ButtonDraw.PerformClick()
         SameImage(builtIn, Render(t))
         f.Close()
+    End Sub
+
+    ''' <summary>A landscape.txt of more than 600 points is read up to the 600 the chart holds, and drawn.</summary>
+    <Fact>
+    Public Sub LongLandscapeFileIsReadUpTo600Points()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "h11long")
+        IO.Directory.CreateDirectory(dir)
+        IO.File.WriteAllText(IO.Path.Combine(dir, "landscape.txt"), "#long" & vbCrLf & String.Concat(Enumerable.Range(0, 700).Select(Function(i) (i \ 30 - 12) & "." & (i Mod 30 \ 3) & "," & (i Mod 2 * 5) & vbCrLf)))
+        Dim old = Environment.CurrentDirectory
+        Dim t As TongariBoshi
+        Try
+            Environment.CurrentDirectory = dir
+            t = New TongariBoshi
+        Finally
+            Environment.CurrentDirectory = old
+        End Try
+        Render(t).Dispose()
     End Sub
 
     ''' <summary>Closing the editor without setting its points leaves nothing for Exit to ask about.</summary>

@@ -79,6 +79,16 @@ Public Class SkyTests
         Assert.Equal(New Date(2031, 1, 12), quadrantids.endDay)
     End Sub
 
+    ''' <summary>Dates worked back from a solar longitude past the 360-to-0 wrap, and from a Julian day in an hour's last half minute.</summary>
+    <Fact>
+    Public Sub DatesFromSolarLongitudeAndJulianDay()
+        Dim tm As New Tenmon
+        ' The March equinox of 2024 was at 12:06 JST.
+        Assert.InRange(tm.getGdayJstFromKoke(2024, 0), #3/20/2024 11:30:00 AM#, #3/20/2024 12:45:00 PM#)
+        ' 2000-01-01 09:59:45 JST rounds to 10:00.
+        Assert.Equal(#1/1/2000 10:00:00 AM#, tm.gregorianDayJST(2451544.5 + 59.75 / 1440))
+    End Sub
+
     Private Shared Function Separation(ByVal ra1 As Double, ByVal dec1 As Double, ByVal ra2 As Double, ByVal dec2 As Double) As Double
         Dim r = Math.PI / 180
         Return Math.Acos(Math.Sin(dec1 * r) * Math.Sin(dec2 * r) + Math.Cos(dec1 * r) * Math.Cos(dec2 * r) * Math.Cos((ra1 - ra2) * 15 * r)) / r

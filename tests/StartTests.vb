@@ -71,4 +71,30 @@ Public Class StartTests
         f.Close()
     End Sub
 
+    ''' <summary>A colour control's custom slot, chosen by a click or from code, keeps its own selection and colour.</summary>
+    <Fact>
+    Public Sub CustomColourSlotKeepsItsOwnSelection()
+        Dim f = NewForm()
+        ' A cancelled colour dialog puts the spectrum control back on its own previous slot.
+        Dim a = f.UsrConColor2SpectrumA
+        a.selectedIndex = 1
+        AnswerDialogs(Sub() CType(a.Controls.Find("RadioButton2", True)(0), RadioButton).PerformClick(), "Cancel")
+        Assert.Equal(1, a.selectedIndex)
+        a.color2 = Color.FromArgb(4, 5, 6)
+        a.selectedIndex = 2
+        Assert.Equal(a.color2, a.selectedColor)
+        a.selectedIndex = 1
+        a.selectedColor = a.color2
+        Assert.Equal({2, 1}, {a.selectedIndex, a.prevIndex})
+        Dim c = f.UsrConColorSeiya
+        c.color5 = Color.FromArgb(1, 2, 3)
+        c.selectedIndex = 1
+        c.selectedIndex = 5
+        Assert.Equal(c.color5, c.selectedColor)
+        c.selectedIndex = 1
+        c.selectedColor = c.color5
+        Assert.Equal({5, 1}, {c.selectedIndex, c.prevIndex})
+        f.Close()
+    End Sub
+
 End Class

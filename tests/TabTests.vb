@@ -41,6 +41,19 @@ Public Class TabTests
         Assert.Single(AnswerDialogs(AddressOf f.Close, "Yes"))
     End Sub
 
+    ''' <summary>A second block of the same name, here a watcher at the end, is read as its own element.</summary>
+    <Fact>
+    Public Sub SecondBlockOfTheSameNameIsReadApart()
+        Dim f = NewForm()
+        f.ToolStripMenuItemEditText.PerformClick()
+        EditText(f, "(<field [^>]*color=)\S+", "$1DarkGreen")
+        EditText(f, "</htbml>", " <watcher>" & vbCrLf & "   <location pref=沖縄県 city=那覇市 />" & vbCrLf & " </watcher>" & vbCrLf & "</htbml>")
+        f.ToolStripButtonTabTextSet.PerformClick()
+        Assert.Equal("沖縄県", Tb(f).Location.ken)
+        Assert.Equal(Color.DarkGreen.ToArgb, Tb(f).seiya.color.ToArgb)
+        AnswerDialogs(AddressOf f.Close, "Yes")
+    End Sub
+
     <Fact>
     Public Sub SavedTextOpensBackIntoTheEditorWithoutChangingTheChart()
         Dim f = NewForm()
