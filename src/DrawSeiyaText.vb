@@ -224,6 +224,7 @@ Public Class DrawSeiyaText
 
         matrxNew.Reset()
         matrxNew.RotateAt(intZahyoD, pf, Drawing2D.MatrixOrder.Append) '(11)
+        matrxOld.Dispose()
         matrxOld = g.Transform '(11)
         g.Transform = matrxNew '(11)
 

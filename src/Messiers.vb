@@ -147,6 +147,7 @@ Public Class Messiers
 
                         ' The previous transform is put back after drawFace, so the rotation turns
                         ' only this symbol and not the labels or later objects.
+                        saveMatrix.Dispose()
                         saveMatrix = g.Transform
                         g.Transform = myMatrix2 '適用
 
@@ -182,6 +183,7 @@ Public Class Messiers
 
         myMatrix2.Dispose()
         myMatrix.Dispose()
+        saveMatrix.Dispose()
         myPen.Dispose()
         myBrush.Dispose()
         myFont.Dispose()
