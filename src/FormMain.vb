@@ -4,9 +4,6 @@ Option Explicit On
 Imports System
 Imports System.Drawing
 
-Imports tongari.CommonConst
-Imports tongari.TongariWave
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form

@@ -76,6 +76,18 @@ Partial Public Class Koses
         End Get
     End Property
 
+    ''' <summary>
+    ''' スペクトル型別の恒星の色。Tentaisの表を、kose(Integer)と同じ既定プロパティ名で読み書きする。
+    ''' </summary>
+    Default Public Property kose(ByVal spectrum As String) As Color
+        Get
+            Return MyBase.spectrumColor(spectrum)
+        End Get
+        Set(ByVal value As Color)
+            MyBase.spectrumColor(spectrum) = value
+        End Set
+    End Property
+
     Public ReadOnly Property koseChihei(ByVal i As Integer) As Tenmon.strcChiheiZahyo
         Get
             Return t.getChiheiB(MyBase.gDayJST, idoKeido, myKose(i).sekkeiSekii)

@@ -2,7 +2,6 @@ Option Strict On
 
 Imports System
 Imports System.Math
-Imports tongari.myDefine
 
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form

@@ -26,19 +26,3 @@ Public Class AKose
         End Set
     End Property
 End Class
-
-Partial Public Class Koses
-
-    ''' <summary>
-    ''' スペクトル型別の恒星の色。Tentaisの表を、kose(Integer)と同じ既定プロパティ名で読み書きする。
-    ''' </summary>
-    Default Public Property kose(ByVal spectrum As String) As Color
-        Get
-            Return MyBase.spectrumColor(spectrum)
-        End Get
-        Set(ByVal value As Color)
-            MyBase.spectrumColor(spectrum) = value
-        End Set
-    End Property
-
-End Class
