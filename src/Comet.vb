@@ -238,21 +238,21 @@ Public Class Comet
     ''' + 1.5 + 1720994.5 - 13 = 2451545.0.
     ''' </summary>
     Public Function julianDayTime(ByVal yyyy As Integer, ByVal mm As Integer, ByVal dd As Double)
-        Dim itr__y As Integer
-        Dim itr__m As Integer
+        Dim intYear As Integer
+        Dim intMonth As Integer
 
         If mm > 2 Then
-            itr__y = yyyy
-            itr__m = mm
+            intYear = yyyy
+            intMonth = mm
         Else
-            itr__y = yyyy - 1
-            itr__m = mm + 12
+            intYear = yyyy - 1
+            intMonth = mm + 12
         End If
 
-        Dim itr__A As Integer = Int(itr__y / 100)
-        Dim itr__B As Integer = 2 - itr__A + Int(itr__A / 4)
+        Dim A As Integer = Int(intYear / 100)
+        Dim B As Integer = 2 - A + Int(A / 4)
 
-        Dim jdt As Double = Int(365.25 * itr__y) + Int(30.6001 * (itr__m + 1)) + dd + 1720994.5 + itr__B
+        Dim jdt As Double = Int(365.25 * intYear) + Int(30.6001 * (intMonth + 1)) + dd + 1720994.5 + B
 
         Return jdt
     End Function
@@ -279,7 +279,6 @@ Public Class Comet
         Dim ret As EC
 
         Dim dblE As Double
-        Dim dblNu As Double
 
         Dim dblMW As Double
         Dim dblW As Double
@@ -403,18 +402,18 @@ Public Class Comet
         ey = ey - psunC.y
         ez = ez - psunC.z
         '----
-        Dim dblSekkeiJi As Double
-        Dim dblSekiiDo As Double
+        Dim dblSekkei As Double
+        Dim dblR As Double
 
         Dim dblSekii As Double
 
         ' Atan2 yields -π to π, and Asin yields -π/2 to π/2.
-        dblSekkeiJi = Math.Atan2(ey, ex)
-        dblSekiiDo = Math.Sqrt(ex * ex + ey * ey + ez * ez)
+        dblSekkei = Math.Atan2(ey, ex)
+        dblR = Math.Sqrt(ex * ex + ey * ey + ez * ez)
 
-        dblSekii = Math.Asin(ez / dblSekiiDo)
+        dblSekii = Math.Asin(ez / dblR)
 
-        ret.setRadValue(dblSekkeiJi, dblSekii)
+        ret.setRadValue(dblSekkei, dblSekii)
 
         Return ret
     End Function
@@ -518,39 +517,35 @@ Public Class Comet
 
     Sub draw(ByVal g As Graphics, ByVal zoom As Double)
         If show Then
-            Dim itr__myPen As Pen = New Pen(color)
-            Dim itr__myBrush As Brush = New SolidBrush(color)
-            Dim myMatrix1 As New System.Drawing.Drawing2D.Matrix
-            Dim myMatrix2 As New System.Drawing.Drawing2D.Matrix
+            Dim myPen As Pen = New Pen(color)
+            Dim myBrush As Brush = New SolidBrush(color)
 
-            Dim itr__x1 As Integer
-            Dim itr__y1 As Integer
-            Dim itr__x2 As Integer
-            Dim itr__y2 As Integer
-            Dim itr__x3 As Integer
-            Dim itr__y3 As Integer
+            Dim x1 As Integer
+            Dim y1 As Integer
+            Dim x2 As Integer
+            Dim y2 As Integer
+            Dim x3 As Integer
+            Dim y3 As Integer
 
-            Dim itr__r As Integer
-            Dim itr__r2 As Integer
+            Dim r As Integer
+            Dim r2 As Integer
 
-            Dim itr__a As Double
-            Dim itr__w As Integer
+            Dim a As Double
+            Dim w As Integer
 
-            Dim itr__xa1 As Integer
-            Dim itr__ya1 As Integer
-            Dim itr__xa2 As Integer
-            Dim itr__ya2 As Integer
+            Dim xa1 As Integer
+            Dim ya1 As Integer
+            Dim xa2 As Integer
+            Dim ya2 As Integer
 
-            Dim itr__xb1 As Integer
-            Dim itr__yb1 As Integer
-            Dim itr__xb2 As Integer
-            Dim itr__yb2 As Integer
+            Dim xb1 As Integer
+            Dim yb1 As Integer
+            Dim xb2 As Integer
+            Dim yb2 As Integer
 
-            itr__myPen.Width = 1
+            myPen.Width = 1
 
             Try
-                Dim sun As Double = mySun.kodo
-
                 Dim e As EC
                 Dim p As EC
                 Dim st As Tenmon.strcSekkeiSekiiZahyo
@@ -569,68 +564,66 @@ Public Class Comet
 
                 ' The head's screen position is read from chihei after sekkei and sekii are set.
                 ' The tail end goes through Tm.getChiheiB explicitly.
-                itr__x1 = myZahyo.toTongariZahyo1(chihei).x * zoom
-                itr__y1 = myZahyo.toTongariZahyo1(chihei).y * zoom
+                x1 = myZahyo.toTongariZahyo1(chihei).x * zoom
+                y1 = myZahyo.toTongariZahyo1(chihei).y * zoom
 
                 p = getTailPos(e, dblL)
 
                 st = getSekkeiSekii(p, gDayJst, strcPQ)
 
                 sc = Tm.getChiheiB(gDayJst, idokeido, st)
-                itr__x3 = myZahyo.toTongariZahyo1(sc).x * zoom
-                itr__y3 = myZahyo.toTongariZahyo1(sc).y * zoom
+                x3 = myZahyo.toTongariZahyo1(sc).x * zoom
+                y3 = myZahyo.toTongariZahyo1(sc).y * zoom
 
                 '入り口
-                itr__r = width / 2 * zoom
-                itr__r2 = itr__r / 2
+                r = width / 2 * zoom
+                r2 = r / 2
 
                 ' Screen angle from the head toward the tail end.
-                itr__a = Math.Atan2(itr__y3 - itr__y1, itr__x3 - itr__x1)
+                a = Math.Atan2(y3 - y1, x3 - x1)
 
                 ' Points r2 to either side of the head, perpendicular to the tail axis.
-                itr__xa1 = itr__x1 + itr__r2 * Math.Cos(itr__a + Math.PI / 2)
-                itr__ya1 = itr__y1 + itr__r2 * Math.Sin(itr__a + Math.PI / 2)
-                itr__xa2 = itr__x1 + itr__r2 * Math.Cos(itr__a - Math.PI / 2)
-                itr__ya2 = itr__y1 + itr__r2 * Math.Sin(itr__a - Math.PI / 2)
+                xa1 = x1 + r2 * Math.Cos(a + Math.PI / 2)
+                ya1 = y1 + r2 * Math.Sin(a + Math.PI / 2)
+                xa2 = x1 + r2 * Math.Cos(a - Math.PI / 2)
+                ya2 = y1 + r2 * Math.Sin(a - Math.PI / 2)
 
                 '出口
-                itr__x2 = itr__x3 + itr__r2 * Math.Cos(itr__a + Math.PI / 2)
-                itr__y2 = itr__y3 + itr__r2 * Math.Sin(itr__a + Math.PI / 2)
+                x2 = x3 + r2 * Math.Cos(a + Math.PI / 2)
+                y2 = y3 + r2 * Math.Sin(a + Math.PI / 2)
 
-                itr__a = Math.Atan2(itr__y2 - itr__ya1, itr__x2 - itr__xa1)
+                a = Math.Atan2(y2 - ya1, x2 - xa1)
 
-                itr__w = Math.Sqrt((itr__x2 - itr__xa1) ^ 2 + (itr__y2 - itr__ya1) ^ 2)
+                w = Math.Sqrt((x2 - xa1) ^ 2 + (y2 - ya1) ^ 2)
 
                 ' Each tail edge spreads 5° (π/36) outward from the axis and has length w.
-                itr__xb1 = itr__xa1 + itr__w * Math.Cos(itr__a + Math.PI / 2 / 18)
-                itr__yb1 = itr__ya1 + itr__w * Math.Sin(itr__a + Math.PI / 2 / 18)
+                xb1 = xa1 + w * Math.Cos(a + Math.PI / 2 / 18)
+                yb1 = ya1 + w * Math.Sin(a + Math.PI / 2 / 18)
 
-                itr__xb2 = itr__xa2 + itr__w * Math.Cos(itr__a - Math.PI / 2 / 18)
-                itr__yb2 = itr__ya2 + itr__w * Math.Sin(itr__a - Math.PI / 2 / 18)
+                xb2 = xa2 + w * Math.Cos(a - Math.PI / 2 / 18)
+                yb2 = ya2 + w * Math.Sin(a - Math.PI / 2 / 18)
 
                 ' Nothing is drawn below the horizon. Any exception during computation or drawing
                 ' ends the call silently.
                 If chihei.kodoDo > 0 Then
                     ' With fill set, only the solid head is drawn, without tail lines.
                     If fill Then
-                        g.FillEllipse(itr__myBrush, itr__x1 - itr__r, itr__y1 - itr__r, itr__r * 2, itr__r * 2)
+                        g.FillEllipse(myBrush, x1 - r, y1 - r, r * 2, r * 2)
                     Else
-                        g.DrawEllipse(itr__myPen, itr__x1 - itr__r, itr__y1 - itr__r, itr__r * 2, itr__r * 2)
+                        g.DrawEllipse(myPen, x1 - r, y1 - r, r * 2, r * 2)
 
                         ' An inner circle of radius r2, concentric with the head.
-                        g.DrawEllipse(itr__myPen, itr__x1 - itr__r2, itr__y1 - itr__r2, itr__r * 1, itr__r * 1)
-                        g.DrawLine(itr__myPen, itr__xa2, itr__ya2, itr__xb2, itr__yb2)
-                        g.DrawLine(itr__myPen, itr__xa1, itr__ya1, itr__xb1, itr__yb1)
-                        g.DrawLine(itr__myPen, itr__x1, itr__y1, itr__x3, itr__y3)
+                        g.DrawEllipse(myPen, x1 - r2, y1 - r2, r * 1, r * 1)
+                        g.DrawLine(myPen, xa2, ya2, xb2, yb2)
+                        g.DrawLine(myPen, xa1, ya1, xb1, yb1)
+                        g.DrawLine(myPen, x1, y1, x3, y3)
 
                     End If
                 End If
             Catch ex As Exception
             End Try
-            itr__myPen.Dispose()
-            itr__myBrush.Dispose()
-            myMatrix1.Dispose()
-            myMatrix2.Dispose()
+            myPen.Dispose()
+            myBrush.Dispose()
 
         End If
     End Sub
@@ -642,17 +635,17 @@ Public Class Comet
     Sub nameDraw(ByVal g As Graphics, ByVal zoom As Double)
         If bolNameShow Then
 
-            Dim itr__name As String
+            Dim strName As String
 
-            Dim itr__line As String = "B"
-            Dim itr__size As Integer
+            Dim strFormatType As String = "B"
+            Dim intOffset As Integer
 
-            itr__size = width / 2
+            intOffset = width / 2
 
-            itr__name = strcKepl.name
+            strName = strcKepl.name
 
             If chihei.kodoDo > 0 Then
-                mySDT.drawText(itr__name, clrNameFontColor, intNameFontSize, strNameFontName, itr__line, itr__size, chihei, g, zoom)
+                mySDT.drawText(strName, clrNameFontColor, intNameFontSize, strNameFontName, strFormatType, intOffset, chihei, g, zoom)
             End If
 
         End If

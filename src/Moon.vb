@@ -198,36 +198,36 @@ Public Class Moon
     Public ReadOnly Property getSekii() As Kaku
         Get
 
-            Dim age As Double
-            Dim T_ As Double
+            Dim sum As Double
+            Dim T_data As Double
             Dim a, b, c As Double
             Dim i, j As Integer
 
             getSekii = New Kaku
-            ' Each row adds a * cos(b * T_ + c) in degrees, and rows with t = 1 are also
-            ' multiplied by T_. With a = 2, b = 0, c = 60 the row adds 2 * cos(60°) = 1.
+            ' Each row adds a * cos(b * T_data + c) in degrees, and rows with t = 1 are also
+            ' multiplied by T_data. With a = 2, b = 0, c = 60 the row adds 2 * cos(60°) = 1.
             j = pSsi(0).n
-            T_ = t.T(gDayJst)
+            T_data = t.T(gDayJst)
 
             For i = j To 1 Step -1
                 a = pSsi(i).a
                 b = pSsi(i).b
                 c = pSsi(i).c
                 If pSsi(i).t = 1 Then
-                    age = age + a * T_ * Math.Cos((b * T_ + c) / 180 * Math.PI)
+                    sum = sum + a * T_data * Math.Cos((b * T_data + c) / 180 * Math.PI)
                 Else
-                    age = age + a * Math.Cos((b * T_ + c) / 180 * Math.PI)
+                    sum = sum + a * Math.Cos((b * T_data + c) / 180 * Math.PI)
                 End If
             Next
 
-            getSekii.deg = age
+            getSekii.deg = sum
         End Get
     End Property
 
     Public ReadOnly Property getSekkei() As Kaku
         Get
 
-            Dim age As Double
+            Dim sum As Double
             Dim T_data As Double
             Dim a, b, c As Double
             Dim i, j As Integer
@@ -241,13 +241,13 @@ Public Class Moon
                 b = pSsk(i).b
                 c = pSsk(i).c
                 If pSsk(i).t = 1 Then
-                    age = age + a * T_data * Math.Cos((b * T_data + c) / 180 * Math.PI)
+                    sum = sum + a * T_data * Math.Cos((b * T_data + c) / 180 * Math.PI)
                 Else
-                    age = age + a * Math.Cos((b * T_data + c) / 180 * Math.PI)
+                    sum = sum + a * Math.Cos((b * T_data + c) / 180 * Math.PI)
                 End If
             Next
             ' The sum goes into ji here, while getSekii puts its sum into deg.
-            getSekkei.ji = age
+            getSekkei.ji = sum
         End Get
     End Property
 
@@ -273,7 +273,6 @@ Public Class Moon
     End Function
 
     Public Overloads Sub draw(ByVal g As Graphics, ByVal zoom As Double)
-        Dim kodo As Double
         Dim x As Integer
         Dim y As Integer
         Dim r As Integer
@@ -282,9 +281,6 @@ Public Class Moon
         Dim getsurei As Double
 
         If show = False Then Exit Sub
-
-        kodo = mySun.kodo
-
 
         ' Radius in pixels. width 10 at zoom 2 gives 10.
         r = CInt(width / 2 * zoom)
@@ -550,14 +546,11 @@ Public Class Moon
     Public Overloads Sub drawGetsure(ByVal g As Graphics, ByVal zoom As Double)
         '情報データの描画
 
-        Dim kodo As Double
         Dim getsureiStr As String
         Dim idoStr As String
         Dim yokoHankei As Integer
 
         If getsureShow = False Then Exit Sub
-
-        kodo = mySun.kodo
 
         ' The label always shows one decimal. 5.0 formats as "5", so ".0" is added back to give
         ' 5.0.

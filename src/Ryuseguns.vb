@@ -246,9 +246,6 @@ Public Class Ryuseguns
         Dim pn As Pen = New Pen(Me.color)
         Dim px As New PointF()
         Dim gm As System.Drawing.Drawing2D.Matrix = New Drawing2D.Matrix, gm2 As Drawing2D.Matrix = New Drawing2D.Matrix
-        Dim cos60, sin60 As Double
-        cos60 = Math.Cos(Math.PI / 6)
-        sin60 = Math.Sin(Math.PI / 6)
 
         ' Nothing is drawn when the showers are hidden, or when chukoHakumeShow is on and the Sun
         ' is above the horizon.

@@ -181,10 +181,6 @@ Public Class Sun
 
         Dim intZahyoX As Integer
         Dim intZahyoY As Integer
-        Dim intZahyoR As Integer
-        Dim re As Double
-        Dim sg As Double
-        Dim theta As Double
 
         Dim subX1 As Integer
         Dim subY1 As Integer
@@ -211,7 +207,6 @@ Public Class Sun
         '図の大きさ
         intZuRyo = width / 2 * zoom '(11)
 
-        re = t.getsurei(gDayJst)
         ' Both are recomputed from gDayJst on every draw.
         sekii = getSekii
         sekkei = getSekkei
@@ -220,8 +215,6 @@ Public Class Sun
         intZahyoX = myZahyo.toTongariZahyo1(chihei).x * zoom
         intZahyoY = myZahyo.toTongariZahyo1(chihei).y * zoom
 
-
-        theta = chihei.hoiJi / 12 * Math.PI * (360 - myZahyo.noriDo) / 360
 
         ' Below 10 degrees of kodo, the setting color (when enabled) replaces the normal color for
         ' every shape drawn after this point.

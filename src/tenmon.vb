@@ -430,25 +430,25 @@ Public Class Tenmon
         dblJday = dblJday + 0.875
         Dim jdrVal As Double = Math.Floor(dblJday)
         Dim jdrFr As Double = dblJday - jdrVal
-        Dim value As Double = Math.Floor(((jdrVal - 1867216.25) / 36524.25))
-        Dim value2 As Double = (Math.Floor(((jdrVal + 1) + value)) - Math.Floor((value / 4))) + 1524.0
-        Dim value3 As Double = Math.Floor(((value2 - 122.1) / 365.25))
-        Dim value4 As Double = Math.Floor((365.25 * value3))
-        Dim value5 As Double = Math.Floor(((value2 - value4) / 30.6001))
-        Dim intDay As Integer = Math.Floor(((value2 - value4) - Math.Floor((30.6001 * value5))))
+        Dim alpha As Double = Math.Floor(((jdrVal - 1867216.25) / 36524.25))
+        Dim B As Double = (Math.Floor(((jdrVal + 1) + alpha)) - Math.Floor((alpha / 4))) + 1524.0
+        Dim C As Double = Math.Floor(((B - 122.1) / 365.25))
+        Dim D As Double = Math.Floor((365.25 * C))
+        Dim E As Double = Math.Floor(((B - D) / 30.6001))
+        Dim intDay As Integer = Math.Floor(((B - D) - Math.Floor((30.6001 * E))))
         Dim intMon As Integer
         Dim intYear As Integer
 
         ' Undoes the month 13/14 shift.
-        If value5 < 13.5 Then
-            intMon = value5 - 1
+        If E < 13.5 Then
+            intMon = E - 1
         Else
-            intMon = value5 - 13
+            intMon = E - 13
         End If
         If intMon > 2.5 Then
-            intYear = value3 - 4716
+            intYear = C - 4716
         Else
-            intYear = value3 - 4715
+            intYear = C - 4715
         End If
 
         Dim intHour As Integer
