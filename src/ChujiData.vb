@@ -851,8 +851,8 @@ Public Class UserTexts
         myUserText(intTextsNum) = userText
     End Sub
     Public Sub draw(ByVal g As Graphics, ByVal zoom As Double)
-        Dim a As System.Drawing.Brush
-        Dim b As Color
+        Dim myBrush As System.Drawing.Brush
+        Dim myColor As Color
 
 
         Dim i As Integer
@@ -867,8 +867,8 @@ Public Class UserTexts
         ' Texts use the same 1-based slots as UserSquares.
         For i = 1 To intTextsNum
 
-            b = myUserText(i).color
-            a = New SolidBrush(b)
+            myColor = myUserText(i).color
+            myBrush = New SolidBrush(myColor)
 
             Try
                 ff = New Font(New FontFamily(myUserText(i).fontName), CSng(myUserText(i).fontSize * zoom), GraphicsUnit.Pixel)
@@ -922,14 +922,14 @@ Public Class UserTexts
 
                 ' The unzoomed size is passed with zoom separately; the Font built above is not
                 ' used on this path.
-                s.drawText(myString, b, size, fontName, "B", 0, z, g, zoom)
+                s.drawText(myString, myColor, size, fontName, "B", 0, z, g, zoom)
 
             Else
 
-                g.DrawString(myString, ff, a, x, y)
+                g.DrawString(myString, ff, myBrush, x, y)
 
             End If
-            a.Dispose()
+            myBrush.Dispose()
             ff.Dispose()
 
         Next
@@ -938,27 +938,27 @@ Public Class UserTexts
 
     Private Function getTagtoMyString(ByVal myString As String) As String
 
-        Dim s1 As String = "Copyright(c)2005-" & Now.Year.ToString & "Hanako Sample サンプル工房"
-        Dim s2 As String = stcLocation.ken & " " & stcLocation.shi
-        Dim s3 As String = stcLocation.tokeiHokui
+        Dim strCopyright As String = "Copyright(c)2005-" & Now.Year.ToString & "Hanako Sample サンプル工房"
+        Dim strPrefCity As String = stcLocation.ken & " " & stcLocation.shi
+        Dim strLocation As String = stcLocation.tokeiHokui
         ' String.Replace is case-sensitive, so only upper-case E and N are swapped. The text
         ' inserted for E contains no N, so the two steps do not interfere.
-        s3 = s3.Replace("E", "東経")
-        s3 = s3.Replace("N", "/北緯")
-        s3 = s3.Replace("°", "度")
-        s3 = s3.Replace("′", "分")
-        s3 = s3.Replace("″", "秒")
+        strLocation = strLocation.Replace("E", "東経")
+        strLocation = strLocation.Replace("N", "/北緯")
+        strLocation = strLocation.Replace("°", "度")
+        strLocation = strLocation.Replace("′", "分")
+        strLocation = strLocation.Replace("″", "秒")
 
         ' Numbers are not zero-padded: 9:05 becomes 9時5分.
-        Dim s4 As String = datGdayJST.Year.ToString & "年" & datGdayJST.Month.ToString & "月" & datGdayJST.Day.ToString & "日" & datGdayJST.Hour.ToString & "時" & datGdayJST.Minute.ToString & "分"
+        Dim strDateTime As String = datGdayJST.Year.ToString & "年" & datGdayJST.Month.ToString & "月" & datGdayJST.Day.ToString & "日" & datGdayJST.Hour.ToString & "時" & datGdayJST.Minute.ToString & "分"
 
 
         ' A tag must match exactly, including both dollar signs; any other tag is left as typed.
-        myString = myString.Replace("$Copyright$", s1)
-        myString = myString.Replace("$PrefCity$", s2)
-        myString = myString.Replace("$Location$", s3)
-        myString = myString.Replace("$DateTime$", s4)
-        myString = myString.Replace("$MyName$", "とんがり星４")
+        myString = myString.Replace("$Copyright$", strCopyright)
+        myString = myString.Replace("$PrefCity$", strPrefCity)
+        myString = myString.Replace("$Location$", strLocation)
+        myString = myString.Replace("$DateTime$", strDateTime)
+        myString = myString.Replace("$MyName$", TongariName)
 
 
         Return myString

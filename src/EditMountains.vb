@@ -168,7 +168,6 @@ Public Class EditMountains
     ''' segment by segment and then filled.
     ''' </summary>
     Public Sub draw(ByVal g As System.Drawing.Graphics)
-        Dim penBlack As New System.Drawing.Pen(System.Drawing.Color.Black)
         Dim i As Integer
         Dim lastX, lastY As Integer
         Dim newX, newY As Integer
@@ -176,8 +175,7 @@ Public Class EditMountains
 
         Dim pen1 As New System.Drawing.Pen(System.Drawing.Color.Black)
         Dim pen2 As New System.Drawing.Pen(System.Drawing.Color.DarkGreen)
-        Dim penWhite As New System.Drawing.SolidBrush(System.Drawing.Color.White)
-        Dim penStage As New System.Drawing.SolidBrush(System.Drawing.Color.DarkGreen)
+        Dim brushStage As New System.Drawing.SolidBrush(System.Drawing.Color.DarkGreen)
         Dim pointAreye(600) As System.Drawing.PointF
         Dim arrPointIndex As Integer
 
@@ -197,7 +195,7 @@ Public Class EditMountains
                 flg = True
                 lastX = newX
                 lastY = newY
-                g.DrawRectangle(pen1, CInt(newX) - 3, CInt(newY) - 3, 6, 6)
+                g.DrawRectangle(pen1, newX - 3, newY - 3, 6, 6)
 
             Else
                 g.DrawLine(pen2, lastX, lastY, newX, newY)
@@ -205,12 +203,12 @@ Public Class EditMountains
                 lastY = newY
                 If (myPoints(i).kodoDo = 0) Then
                     flg = False
-                    g.DrawRectangle(pen1, CInt(newX) - 3, CInt(newY) - 3, 6, 6)
+                    g.DrawRectangle(pen1, newX - 3, newY - 3, 6, 6)
                     ' The first vertex is repeated to close the polygon, the buffer is trimmed to
                     ' this outline, then it restarts for the next outline.
                     pointAreye(arrPointIndex) = pointAreye(0)
                     ReDim Preserve pointAreye(arrPointIndex)
-                    g.FillPolygon(penStage, pointAreye)
+                    g.FillPolygon(brushStage, pointAreye)
                     arrPointIndex = 0
                     ReDim pointAreye(600)
                 End If

@@ -359,8 +359,8 @@ Public Class Landscape
             p = myPoints(i)
             x = CInt(myZahyo.toTongariZahyo1(p).x * zoom)
             y = CInt(myZahyo.toTongariZahyo1(p).y * zoom)
-            points(j).X = CSng(x)
-            points(j).Y = CSng(y)
+            points(j).X = x
+            points(j).Y = y
             ' A point at altitude 0 ends the current segment and starts the next, so points
             ' after the last altitude-0 point are never drawn.
             If p.kodoDo = 0 And i > 1 Then

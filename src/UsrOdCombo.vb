@@ -50,9 +50,6 @@ Public Class UsrOdCombo
     End Sub
     Private Sub ComboBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ComboBox1.DrawItem
         Dim combo As ComboBox
-        Dim bgBrush As Brush
-        Dim textBrush As Brush
-        Dim b As String
         Dim theRectangle As RectangleF     ' 領域を表す構造体Structureを宣言
         Dim theX As Integer
         Dim theY As Integer
@@ -65,10 +62,6 @@ Public Class UsrOdCombo
 
         combo = DirectCast(sender, ComboBox)
 
-        bgBrush = Brushes.BlueViolet
-        textBrush = Brushes.BlueViolet
-
-        b = combo.Items(e.Index).ToString()
         theRectangle.X = e.Bounds.X
         theRectangle.Y = e.Bounds.Y
         theX = theRectangle.X
@@ -76,7 +69,7 @@ Public Class UsrOdCombo
         theRectangle.Width = e.Bounds.Width
         theRectangle.Height = e.Bounds.Height
         cl = DirectCast(combo.Items(e.Index), Color)
-        Dim solidBrush2 As New SolidBrush(cl)
+        Dim swatchBrush As New SolidBrush(cl)
         e.DrawBackground()
         e.DrawBackground()
         'RectangleF形　は本来小数点をとるが　面倒なので整数で扱おう
@@ -84,11 +77,11 @@ Public Class UsrOdCombo
             e.Graphics.DrawRectangle(Pens.Black, theX - 2, theY + 2, 50, 10)
 
         Else
-            e.Graphics.FillRectangle(solidBrush2, theX - 2, theY + 2, 50, 10)
+            e.Graphics.FillRectangle(swatchBrush, theX - 2, theY + 2, 50, 10)
         End If
         e.Graphics.DrawLine(Pens.Aqua, theX + 50, theY + 6, theX + 100, theY + 6)
         e.DrawFocusRectangle()
-        solidBrush2.Dispose()
+        swatchBrush.Dispose()
     End Sub
 
 End Class

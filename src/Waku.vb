@@ -517,10 +517,9 @@ Public Class Waku
     Public Sub drawKiritori(ByVal g As System.Drawing.Graphics, ByVal zoom As Double)
         Dim chiheiPoint As Tenmon.strcChiheiZahyo
         Dim y As Single
-        Dim str As String
         Dim str2 As String
         Dim size As Integer
-        Dim stmp, str1 As String
+        Dim str1 As String
         If bolKiritoriShow Then
             y = -0.5 - (90 * myZahyo.wakuWidth / myZahyo.seiyaR)
             ' The text is split at Int(size / 2). With a length of 16, str2 holds the first 8
@@ -553,7 +552,6 @@ Public Class Waku
     Private Function drawString(ByVal g As System.Drawing.Graphics, ByVal zoom As Double, ByVal strString As String, ByVal chihei As Tenmon.strcChiheiZahyo, ByVal strStringFontName As String, ByVal sngStringFontSize As Single, ByVal clrStringFontColor As Color, ByVal bolRorL As Boolean, ByVal fmt As StringAlignment) As Double
 
         Dim i As Integer
-        Dim j As Integer
         Dim x As Integer
         Dim y As Integer
         Dim angle As Integer
@@ -569,7 +567,7 @@ Public Class Waku
         Dim pnt As PointF
         Dim fnt As Font
         Dim drawBrush As New SolidBrush(clrStringFontColor)
-        Dim fmt_1 As New StringFormat
+        Dim drawFormat As New StringFormat
         Dim chiheiTmpPoint As Tenmon.strcChiheiZahyo    '地平座標の作業用
 
 
@@ -585,8 +583,8 @@ Public Class Waku
             fnt = New Font(New FontFamily("ＭＳ ゴシック"), fntSize, FontStyle.Regular, GraphicsUnit.Pixel)
         End Try
 
-        fmt_1.Alignment = fmt
-        fmt_1.LineAlignment = StringAlignment.Near
+        drawFormat.Alignment = fmt
+        drawFormat.LineAlignment = StringAlignment.Near
         strLength = Len(strString)
         chiheiTmpPoint = chihei
 
@@ -633,7 +631,7 @@ Public Class Waku
             ' never pile up.
             matrix = g.Transform
             g.Transform = matrix2
-            g.DrawString(str, fnt, drawBrush, x, y, fmt_1)
+            g.DrawString(str, fnt, drawBrush, x, y, drawFormat)
             g.Transform = matrix
             matrix.Dispose()
             ' The advance uses the font em size, not the measured glyph width. A "." leaves 0.4 of
@@ -648,7 +646,7 @@ Public Class Waku
         Next i
 
         matrix2.Dispose()
-        fmt_1.Dispose()
+        drawFormat.Dispose()
         fnt.Dispose()
         drawBrush.Dispose()
         ' One more advance after the last character so the returned hour leaves a gap before any
