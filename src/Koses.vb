@@ -7,8 +7,6 @@ Partial Public Class Koses
     Private bolNumColorKose As Boolean, bolShineShow As Boolean
 
     Public Sub New(ByVal myZahyo As Zahyo, ByVal mySun As Sun, ByVal myCatalogName As String)
-        Dim myBar As ProgressBar = Nothing
-
         Me.zahyo = myZahyo
         Me.t = New Tenmon
         Me.s = New DrawSeiyaText(myZahyo)
@@ -42,7 +40,7 @@ Partial Public Class Koses
         ' Z is used for stars without a spectral letter.
         Me("Z") = Me.color
 
-        setCatalog(myCatalogName, myBar)
+        setCatalog(myCatalogName, Nothing)
     End Sub
 
     Public Property shineShow() As Boolean

@@ -18,31 +18,31 @@ Public Class Messiers
     Sub New(ByVal myZahyo As Zahyo, ByVal mySun As Sun)
 
         Dim i, j, n As Integer
-        Dim src_Renamed(200), sRet(200) As String
+        Dim strLines(200), strLine(200) As String
         zahyo = myZahyo
         sun = mySun
         t = New Tenmon
         s = New DrawSeiyaText(myZahyo)
 
         'MESSIER.txtをもとに配列を作成
-        src_Renamed = Split(My.Resources.Resources.MESSIER, vbCrLf)
+        strLines = Split(My.Resources.Resources.MESSIER, vbCrLf)
         ' Row 0 is skipped as a header, and the last split element is never read, so the text must
         ' end with a line break or its final row is lost.
-        n = src_Renamed.GetUpperBound(0) - 1
+        n = strLines.GetUpperBound(0) - 1
         For i = 1 To n
-            sRet = src_Renamed(i).Split(",")
+            strLine = strLines(i).Split(",")
             ' Column 0 becomes the array index: a repeated number overwrites the earlier row, and
             ' a number above 200 throws.
-            j = CInt(Val(sRet(0)))
+            j = CInt(Val(strLine(0)))
             myMessiers(j) = New AMessier
             myMessiers(j).messirNum = j
-            myMessiers(j).sekkei.setHMS(sRet(1))
-            myMessiers(j).sekii.setDMS(sRet(2))
-            myMessiers(j).type = sRet(3)
-            myMessiers(j).tokyu = CSng(Val(sRet(4)))
+            myMessiers(j).sekkei.setHMS(strLine(1))
+            myMessiers(j).sekii.setDMS(strLine(2))
+            myMessiers(j).type = strLine(3)
+            myMessiers(j).tokyu = CSng(Val(strLine(4)))
             myMessiers(j).name = ""
             ' Columns 5 and 6 are not read.
-            myMessiers(j).name = sRet(7)
+            myMessiers(j).name = strLine(7)
         Next
         ' draw walks indexes 1 to starsNum, so objects whose M number is larger than the data row
         ' count are never drawn.
@@ -97,7 +97,7 @@ Public Class Messiers
         Dim myFont As Font = New Font(numFontName, CSng(numFontSize * zoom))
         Dim x, y, r, x1, y1, d, height, xstr, ystr, rotate_ang, width_circle As Single
         Dim pt As PointF
-        Dim text As String
+        Dim formatType As String
         Dim myMatrix, myMatrix2 As New System.Drawing.Drawing2D.Matrix
         Dim saveMatrix As New Drawing2D.Matrix
 
@@ -109,7 +109,7 @@ Public Class Messiers
         xstr = r
         ystr = r + numFontSize
         width_circle = r + numFontSize * 2
-        text = "B"
+        formatType = "B"
         For i = 1 To starsNum
             If Not myMessiers(i) Is Nothing Then
 
@@ -159,23 +159,23 @@ Public Class Messiers
                     ' Labels sit outside the filter above and need height above 5, so they can
                     ' appear even when the symbol is filtered out.
                     If numShow And height > 5 Then
-                        Call drawNum(i, text, xstr, g, zoom)
+                        Call drawNum(i, formatType, xstr, g, zoom)
                     End If
                     If nameShow And height > 5 Then
-                        Dim TEXT2 As String = myMessiers(i).name
+                        Dim nameText As String = myMessiers(i).name
                         Dim ystr2 As Single = 0
                         ' M60 carries the name of M87 one line further down, and M87's own name is
                         ' left empty.
                         If i = 60 Then
-                            TEXT2 = myMessiers(87).name & "(M87)"
+                            nameText = myMessiers(87).name & "(M87)"
                             ystr2 = width_circle
                         ElseIf i = 87 Then
-                            TEXT2 = ""
+                            nameText = ""
                         Else
                             ystr2 = ystr
                         End If
-                        Call s.drawText(TEXT2, nameFontColor, nameFontSize,
-                        nameFontName, text, ystr2, Me.messierChihei(i), g, zoom)
+                        Call s.drawText(nameText, nameFontColor, nameFontSize,
+                        nameFontName, formatType, ystr2, Me.messierChihei(i), g, zoom)
                     End If
                 End If
             End If
@@ -369,7 +369,7 @@ Public Class Messiers
             ' The second line sits one unzoomed font size below the first.
             y = offset + numFontSize
             Call s.drawText(numStr2, numFontColor, numFontSize,
-             numFontName, formatType, CDbl(y), Me.messierChihei(n), g, zoom)
+             numFontName, formatType, y, Me.messierChihei(n), g, zoom)
             numStr2 = ""
         End If
 

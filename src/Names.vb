@@ -23,22 +23,20 @@ Public Class Names
 
     Public Sub New(ByVal seiza As Seizas)
         Dim openedFile As String()
-        Dim a1 As String()
+        Dim strLine As String()
         Dim m As Integer
-        Dim i As String
-        Dim k, n, o, p As Integer
-        Dim q As Single
+        Dim k, n, intType, intOffset As Integer
+        Dim sngTokyu As Single
         Dim formattype As String = ""
-        Dim names As String = ""
+        Dim strName As String = ""
         mySeiza = seiza
         myKoses = mySeiza.koses
         sun = myKoses.sun
         t = New Tenmon
         s = New DrawSeiyaText(myKoses.zahyo)
-        i = My.Resources.NAMES
         ' Splitting on CR alone leaves a leading LF on each later row. Only field 0 gets it, and
         ' Val skips it.
-        openedFile = i.Split(CType(vbCr, Char))
+        openedFile = My.Resources.NAMES.Split(CType(vbCr, Char))
         ' Row 0 and the element after the final CR are skipped. For example, a header plus 3 rows,
         ' each ending in CR, splits into 5 elements, so m = 3 and rows 1 to 3 are read.
         m = openedFile.GetUpperBound(0)
@@ -46,22 +44,22 @@ Public Class Names
         starsNum = m
         For k = 1 To m
             ' Each row needs at least 6 comma-separated fields. myName holds at most 300 rows.
-            a1 = openedFile(k).Split(CType(",", Char))
-            o = CInt(Val(a1(0)))
-            names = a1(1)
-            n = CInt(Val(a1(2)))
-            formattype = a1(3)
-            p = CInt(Val(a1(4)))
-            q = CSng(Val(a1(5)))
+            strLine = openedFile(k).Split(CType(",", Char))
+            intType = CInt(Val(strLine(0)))
+            strName = strLine(1)
+            n = CInt(Val(strLine(2)))
+            formattype = strLine(3)
+            intOffset = CInt(Val(strLine(4)))
+            sngTokyu = CSng(Val(strLine(5)))
             myName(k) = New AName
             '座標は虚星を基準とする
             myName(k).sekkei = myKoses(n).sekkei
             myName(k).sekii = myKoses(n).sekii
-            myName(k).type = o
+            myName(k).type = intType
             myName(k).formattype = formattype
-            myName(k).offset = p
-            myName(k).tokyu = q
-            myName(k).name = names
+            myName(k).offset = intOffset
+            myName(k).tokyu = sngTokyu
+            myName(k).name = strName
             myName(k).koseNum = n
 
         Next k
@@ -210,12 +208,10 @@ Public Class Names
         Dim formattype As String
         Dim i As Integer
         Dim fontcolor As System.Drawing.Color
-        Dim DCalendar As Boolean
         Dim n As String
 
         ' With twilight display on and the sun above the horizon, no label is drawn.
-        DCalendar = chukoHakumeShow And sun.kodo > 0
-        If DCalendar Then Exit Sub
+        If chukoHakumeShow And sun.kodo > 0 Then Exit Sub
 
         fontname = ""
         For i = 1 To starsNum

@@ -211,18 +211,18 @@ Public Class Tentais
     ''' Nothing, which for Color is Color.Empty, instead of throwing. Setting an existing key
     ''' replaces its color.
     ''' </summary>
-    Default Public Property spectrumColor(ByVal t As String) As System.Drawing.Color
+    Default Public Property spectrumColor(ByVal spectrum As String) As System.Drawing.Color
         Get
             Dim o As Object
-            o = clrSpectrum.Item(t)
+            o = clrSpectrum.Item(spectrum)
             If o Is Nothing Then
                 Return Nothing
             Else
-                Return CType(clrSpectrum.Item(t), System.Drawing.Color)
+                Return CType(clrSpectrum.Item(spectrum), System.Drawing.Color)
             End If
         End Get
         Set(ByVal value As System.Drawing.Color)
-            clrSpectrum.Item(t) = value
+            clrSpectrum.Item(spectrum) = value
         End Set
     End Property
 
