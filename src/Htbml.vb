@@ -526,7 +526,7 @@ Public Class Htbml
         Dim tag_i As Integer
         Dim tagArr() As String
         Dim aLine(1000) As String
-        Dim tag As String = ""
+        Dim seizaName As String = ""
         Dim elemName As String = ""
         Dim attrName As String = ""
         Dim attrValue As String = ""
@@ -543,20 +543,20 @@ Public Class Htbml
         Dim month As Integer = 0
         Dim day As Double = 0.0
         Dim c As New Globalization.CultureInfo("en-US", True)
-        Dim index As Integer
-        Dim indexNumber As Integer
-        Dim indexNumber2 As Integer
-        Dim indexNumber3 As Integer
+        Dim textIndex As Integer
+        Dim lineIndex As Integer
+        Dim squareIndex As Integer
+        Dim chujiIndex As Integer
         Dim seizaNameIndex As Integer
 
         ' The format of each entry is taken from how it is used below: fields separated by ";" in
         ' the order "htbml", element, attribute or child element, value or child attribute, child
         ' value.
         aLine = Engine.getHtbml(strHtbml)
-        index = 1
-        indexNumber = 1
-        indexNumber2 = 1
-        indexNumber3 = 1
+        textIndex = 1
+        lineIndex = 1
+        squareIndex = 1
+        chujiIndex = 1
         seizaNameIndex = 1
 
         ' The loop reads every entry of the array from getHtbml. Empty or Nothing entries leave
@@ -601,7 +601,7 @@ Public Class Htbml
                 ' Only the exact text "2.2" is accepted; "2.20" or "2.3" is refused. Entries
                 ' before the ver entry have already been applied when this check fails.
                 Case "ver"
-                    If attrName = "2.2" Then
+                    If attrName = TongariHtbmlVer Then
                     Else
                         MsgBox("htbmlファイルのバージョンが違います" & ControlChars.CrLf & "Ver.2.2以上が必要です", , "とんがり星")
                         Return False
@@ -1135,10 +1135,10 @@ Public Class Htbml
                                     tb.landscape.dayColor = getColor(subValue)
                                     Exit Select
                                 Case "style"
-                                    tb.landscape.style = CInt(getStyle(subValue))
+                                    tb.landscape.style = getStyle(subValue)
                                     Exit Select
                                 Case "pattern"
-                                    tb.landscape.pattern = CInt(getPattern(subValue))
+                                    tb.landscape.pattern = getPattern(subValue)
                                     Exit Select
                             End Select
                         Case "cutting"
@@ -1492,124 +1492,124 @@ Public Class Htbml
                     Select Case attrValue.ToLower
                         Case "value"
                             seizaNameIndex += 1
-                        ' The name entry sets tag and the show entry applies to that name, so name
-                        ' must come before show in each element. makeHtbmlText writes name first.
+                        ' The name entry sets seizaName and the show entry applies to that name, so
+                        ' name must come before show in each element. makeHtbmlText writes name first.
                         ' The child element name sits in attrName and is not checked.
                         Case "name"
-                            tag = subValue
+                            seizaName = subValue
                         Case "show"
-                            tb.seiza.aSeizaShowByName(tag) = getBoolean(subValue)
+                            tb.seiza.aSeizaShowByName(seizaName) = getBoolean(subValue)
                     End Select
                 Case "text"
                     Select Case attrName.ToLower
                         ' A "value" entry closes the current record: attributes read before it go
-                        ' into userText(index), and the index then moves on. Attributes with no
+                        ' into userText(textIndex), and the index then moves on. Attributes with no
                         ' later "value" are overwritten by the next text, or are never added.
                         Case "value"
                             ' The arrays have an upper bound of 100. A 101st record of one kind
                             ' indexes past them and throws IndexOutOfRangeException.
-                            userText(index).text = attrValue
-                            index += 1
+                            userText(textIndex).text = attrValue
+                            textIndex += 1
                         Case "top"
-                            userText(index).y = CSng(Val(attrValue) * mmToPx)
+                            userText(textIndex).y = CSng(Val(attrValue) * mmToPx)
                         Case "left"
-                            userText(index).x = CSng(Val(attrValue) * mmToPx)
+                            userText(textIndex).x = CSng(Val(attrValue) * mmToPx)
                         ' bottom and right store negated values. For example, right=20 gives x =
                         ' -20 * mmToPx; makeHtbmlText always writes left and top.
                         Case "bottom"
-                            userText(index).y = CSng(Val(attrValue) * mmToPx * -1)
+                            userText(textIndex).y = CSng(Val(attrValue) * mmToPx * -1)
                         Case "right"
-                            userText(index).x = CSng(Val(attrValue) * mmToPx * -1)
+                            userText(textIndex).x = CSng(Val(attrValue) * mmToPx * -1)
                         Case "size"
-                            userText(index).fontSize = CInt(Val(attrValue) * ptToPx)
+                            userText(textIndex).fontSize = CInt(Val(attrValue) * ptToPx)
                         Case "color"
-                            userText(index).color = getColor(attrValue)
+                            userText(textIndex).color = getColor(attrValue)
                         Case "font"
-                            userText(index).fontName = attrValue
+                            userText(textIndex).fontName = attrValue
                         Case "onfield"
-                            userText(index).onSeiya = getBoolean(attrValue)
+                            userText(textIndex).onSeiya = getBoolean(attrValue)
                     End Select
                 Case "line"
                     Select Case attrName.ToLower
                         ' As with texts, the counter only moves on a "value" entry, so each line
                         ' record needs one after its coordinates or the next line overwrites them.
                         Case "value"
-                            indexNumber += 1
+                            lineIndex += 1
                         Case "x1"
-                            userLine(indexNumber).x1 = Val(attrValue) * mmToPx
+                            userLine(lineIndex).x1 = Val(attrValue) * mmToPx
                         Case "y1"
-                            userLine(indexNumber).y1 = Val(attrValue) * mmToPx
+                            userLine(lineIndex).y1 = Val(attrValue) * mmToPx
                         Case "x2"
-                            userLine(indexNumber).x2 = Val(attrValue) * mmToPx
+                            userLine(lineIndex).x2 = Val(attrValue) * mmToPx
                         Case "y2"
-                            userLine(indexNumber).y2 = Val(attrValue) * mmToPx
+                            userLine(lineIndex).y2 = Val(attrValue) * mmToPx
                         Case "color"
-                            userLine(indexNumber).color = getColor(attrValue)
+                            userLine(lineIndex).color = getColor(attrValue)
                         Case "width"
-                            userLine(indexNumber).width = CInt(Val(attrValue))
+                            userLine(lineIndex).width = CInt(Val(attrValue))
                         Case "style"
-                            userLine(indexNumber).style = getStyle(attrValue)
+                            userLine(lineIndex).style = getStyle(attrValue)
                     End Select
                 Case "square"
                     Select Case attrName.ToLower
                         Case "value"
                             ' Squares advance their slot only on "value", like texts and lines.
-                            indexNumber2 += 1
+                            squareIndex += 1
                         Case "x"
-                            userSquare(indexNumber2).x = CSng(Val(attrValue) * mmToPx)
+                            userSquare(squareIndex).x = CSng(Val(attrValue) * mmToPx)
                         Case "y"
-                            userSquare(indexNumber2).y = CSng(Val(attrValue) * mmToPx)
+                            userSquare(squareIndex).y = CSng(Val(attrValue) * mmToPx)
                         Case "width"
-                            userSquare(indexNumber2).width = CSng(Val(attrValue) * mmToPx)
+                            userSquare(squareIndex).width = CSng(Val(attrValue) * mmToPx)
                         Case "height"
-                            userSquare(indexNumber2).height = CSng(Val(attrValue) * mmToPx)
+                            userSquare(squareIndex).height = CSng(Val(attrValue) * mmToPx)
                         Case "color"
-                            userSquare(indexNumber2).lineColor = getColor(attrValue)
+                            userSquare(squareIndex).lineColor = getColor(attrValue)
                         Case "linewidth"
-                            userSquare(indexNumber2).lineWidth = CInt(Val(attrValue))
+                            userSquare(squareIndex).lineWidth = CInt(Val(attrValue))
                         Case "linestyle"
-                            userSquare(indexNumber2).lineStyle = getStyle(attrValue)
+                            userSquare(squareIndex).lineStyle = getStyle(attrValue)
                     End Select
                 Case "chuji"
                     Select Case attrName.ToLower
                         Case "value"
                             ' Insets advance their slot only on "value", like texts and lines.
-                            indexNumber3 += 1
+                            chujiIndex += 1
                         Case "top"
-                            chuji(indexNumber3).y = CInt(Val(attrValue) * mmToPx)
+                            chuji(chujiIndex).y = CInt(Val(attrValue) * mmToPx)
                         Case "left"
-                            chuji(indexNumber3).x = CInt(Val(attrValue) * mmToPx)
+                            chuji(chujiIndex).x = CInt(Val(attrValue) * mmToPx)
                         ' As with texts, bottom and right are stored as negated pixel values.
                         Case "bottom"
-                            chuji(indexNumber3).y = CInt(Val(attrValue) * mmToPx * -1)
+                            chuji(chujiIndex).y = CInt(Val(attrValue) * mmToPx * -1)
                         Case "right"
-                            chuji(indexNumber3).x = CInt(Val(attrValue) * mmToPx * -1)
+                            chuji(chujiIndex).x = CInt(Val(attrValue) * mmToPx * -1)
                         Case "zoom"
-                            chuji(indexNumber3).zoom = Val(attrValue)
+                            chuji(chujiIndex).zoom = Val(attrValue)
                     End Select
             End Select
         Next i
         ' Every counter starts at 1 and is raised by each "value" entry, so subtracting 1 gives
         ' the number of completed records. The userText, userLine, userSquare and chuji slots
         ' start at 1 and slot 0 is never filled.
-        index -= 1
-        indexNumber -= 1
-        indexNumber2 -= 1
-        indexNumber3 -= 1
+        textIndex -= 1
+        lineIndex -= 1
+        squareIndex -= 1
+        chujiIndex -= 1
         seizaNameIndex -= 1
         ' Records are handed to tb only after the whole loop has run, so an early Return False
         ' adds no texts, lines, squares or insets. Settings already written to tb, op and lc
         ' before that point stay changed.
-        For i = 1 To index
+        For i = 1 To textIndex
             tb.userTexts.addText(userText(i))
         Next i
-        For i = 1 To indexNumber
+        For i = 1 To lineIndex
             tb.userLines.addLine(userLine(i))
         Next i
-        For i = 1 To indexNumber2
+        For i = 1 To squareIndex
             tb.userSquares.addSquare(userSquare(i))
         Next i
-        For i = 1 To indexNumber3
+        For i = 1 To chujiIndex
             tb.chujis.addChuji(chuji(i))
         Next i
         Return True

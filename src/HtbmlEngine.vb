@@ -7,8 +7,8 @@ Public Class HtbmlEngine
         ' Every entry takes at least one character of the text, so Len + 1 slots always leave a
         ' Nothing after the last entry.
         Dim htbmls(Len(htbml) + 1) As String, htbmlchilds(1000) As String
-        Dim iLine As Integer, iLink As Integer
-        Dim strLine As String, strLink As String, strCol As String
+        Dim iChild As Integer, iEntry As Integer
+        Dim strAttrValue As String, strElement As String, strAttr As String
         Dim strValue As String, strContent As String, strHtbmlPattern As String
 
         ' Elementの開始タグと終了タグにより要素をマッチング
@@ -31,32 +31,32 @@ Public Class HtbmlEngine
 
         Dim m1 As Match = r1.Match(htbml)
         While m1.Success
-            strLink = m1.Groups(1).Value ' 要素名
+            strElement = m1.Groups(1).Value ' 要素名
             Dim m2 As Match = r2.Match(m1.Groups(2).Value) ' 属性と値検索のための、要素の開始タグ内容
             strValue = m1.Groups(4).Value ' 内容
 
             strContent = m1.Groups(3).Value  ' 子要素検索のための要素の内容
             While m2.Success
-                iLink = iLink + 1
-                strCol = m2.Groups(1).Value  ' 属性名
-                strLine = m2.Groups(2).Value ' 値
-                htbmls(iLink) = strLink & ";" & strCol & ";" & strLine
+                iEntry = iEntry + 1
+                strAttr = m2.Groups(1).Value  ' 属性名
+                strAttrValue = m2.Groups(2).Value ' 値
+                htbmls(iEntry) = strElement & ";" & strAttr & ";" & strAttrValue
                 m2 = m2.NextMatch()
             End While
-            iLink = iLink + 1
-            htbmls(iLink) = strLink & ";" & "value" & ";" & strValue
+            iEntry = iEntry + 1
+            htbmls(iEntry) = strElement & ";" & "value" & ";" & strValue
 
             ' An empty group 3 also equals Nothing, so only elements that contain child markup
             ' recurse.
             If strContent <> Nothing Then
                 htbmlchilds = getHtbml(strContent)
-                iLine = 1
-                Do While htbmlchilds(iLine) <> Nothing
-                    iLink = iLink + 1
+                iChild = 1
+                Do While htbmlchilds(iChild) <> Nothing
+                    iEntry = iEntry + 1
                     ' Each child entry gets the parent name in front, giving
                     ' "parent;child;attribute;value".
-                    htbmls(iLink) = strLink & ";" & htbmlchilds(iLine)
-                    iLine = iLine + 1
+                    htbmls(iEntry) = strElement & ";" & htbmlchilds(iChild)
+                    iChild = iChild + 1
                 Loop
             End If
             m1 = m1.NextMatch()
