@@ -189,7 +189,7 @@ Partial Public Class FormMain
         ' While checked, the planet width follows the star width and cannot be edited. Unchecking
         ' only unlocks it and keeps the copied value.
         If CheckBoxMg.Checked = True Then
-            setUDValue(NumericUpDownWidthWakuse, CDbl(NumericUpDownWidthKose.Value))
+            setUDValue(NumericUpDownWidthWakuse, NumericUpDownWidthKose.Value)
             NumericUpDownWidthWakuse.Enabled = False
         Else
             NumericUpDownWidthWakuse.Enabled = True
@@ -198,10 +198,10 @@ Partial Public Class FormMain
 
     ''----------------------------------------------------------------
     ''----------------------------------------------------------------
-    Private Sub _NumericUpDownWidthKose_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownWidthKose.ValueChanged
+    Private Sub NumericUpDownWidthKose_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownWidthKose.ValueChanged
         ' This keeps the copy in step while the lock is on.
         If CheckBoxMg.Checked = True Then
-            setUDValue(NumericUpDownWidthWakuse, CDbl(NumericUpDownWidthKose.Value))
+            setUDValue(NumericUpDownWidthWakuse, NumericUpDownWidthKose.Value)
         End If
     End Sub
     ''----------------------------------------------------------------
@@ -368,7 +368,7 @@ Partial Public Class FormMain
         s = CStr(ComboBoxZoom.SelectedItem)
         ' Each item must be a number followed by a single "%". For example, "150%" gives "150", a
         ' zoom of 1.5 and a bar value of 150.
-        myTb.zoom = CDbl(Val(Mid(s, 1, Len(s) - 1))) / 100
+        myTb.zoom = Val(Mid(s, 1, Len(s) - 1)) / 100
         ' Every listed value must lie within the bar's Minimum to Maximum, or setting Value
         ' throws. Setting Value in code does not raise Scroll, so TrackBarZoom_Scroll does not run
         ' from here.
@@ -426,7 +426,6 @@ Partial Public Class FormMain
     ''----------------------------------------------------------------
     Private Sub DateTimePicker2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker2.ValueChanged
         Dim t_new As System.DateTime
-        Dim t_old As System.DateTime
 
         ' Setting DateTimePicker2.Value below re-enters this handler. The flag makes that nested
         ' call return at once and clears itself.
@@ -436,17 +435,16 @@ Partial Public Class FormMain
         End If
 
         t_new = DateTimePicker2.Value
-        t_old = DateTimePicker2.Value
         ' The hour field wraps without changing the date, so a step across midnight is turned into
         ' a date change. For example, 23:30 on the 5th stepped up to 00:30 becomes 00:30 on the
         ' 6th, and 00:30 on the 5th stepped down to 23:30 becomes 23:30 on the 4th. Only the hour
         ' is compared with the previous value.
         If t_new.Hour = 0 And timeBeforCahange.Hour = 23 Then
             F_datetimeValueChangeCancel = True
-            DateTimePicker2.Value = t_old.AddDays(1)
+            DateTimePicker2.Value = t_new.AddDays(1)
         ElseIf t_new.Hour = 23 And timeBeforCahange.Hour = 0 Then
             F_datetimeValueChangeCancel = True
-            DateTimePicker2.Value = t_old.AddDays(-1)
+            DateTimePicker2.Value = t_new.AddDays(-1)
         End If
         ' Picker 1's handler writes this value straight back to picker 2, which keeps both pickers
         ' equal.
@@ -482,7 +480,7 @@ Partial Public Class FormMain
 
     ''----------------------------------------------------------------
     ''----------------------------------------------------------------
-    Private Sub CheckboxKogai_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxKogai.CheckedChanged
+    Private Sub CheckboxKogai_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxKogai.CheckedChanged
 
         ' At light-pollution level 1 the Milky Way stays on with its density forced to 1. Any
         ' other level turns the Milky Way off. NumericUpDownKogai_ValueChanged applies the same

@@ -25,7 +25,7 @@ Partial Public Class FormMain
         If i < 0 Or F_SetCntrl Then Exit Sub
         myTb.paper = paperNames(i)
         ' 用紙の幅 = (星野部の半径 + 外わくの幅) × 2
-        setUDValue(NumericUpDownSeiyaR, paperWidthMm(i) / 2 - CDbl(NumericUpDownWakuWidth.Value))
+        setUDValue(NumericUpDownSeiyaR, paperWidthMm(i) / 2 - NumericUpDownWakuWidth.Value)
         myTb.zahyo.seiyaR = CInt(NumericUpDownSeiyaR.Value * CDec(mmToPx))
         setPrmSeiyaWakuWidth_B()
     End Sub
