@@ -64,7 +64,7 @@ Public Class TongariBoshi
         myJupiter = New Wakuse(myZahyo, mySun, 3, "JUPITER")
         mySaturn = New Wakuse(myZahyo, mySun, 4, "SATURN")
         myChujis = New Chujis(myZahyo, "chuji.gif")
-        myLandscape = New Landscape(mySeiya, mySun, "landscape.txt")
+        myLandscape = New Landscape(mySeiya, mySun, TongariDefaultLandscapeFileName)
         myComet = New Comet(myZahyo, mySun)
         myRyuseguns = New Ryuseguns(myZahyo, mySun)
         myMessiers = New Messiers(myZahyo, mySun)

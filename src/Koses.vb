@@ -1,4 +1,4 @@
-Partial Public Class Koses
+Public Class Koses
     Inherits Tentais
     ''' <summary>
     ''' Indexed directly by catalogue star number. Unused slots stay Nothing, and draw skips them.

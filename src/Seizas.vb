@@ -110,16 +110,16 @@ Public Class Seizas
     ''' その星座の線に使われている星のうち、いちばん明るい（等級の小さい）星の番号。
     ''' </summary>
     Public Function getMaxTokyuKoseNumByName(ByVal name As String) As Integer
-        Dim i, j, n, num As Integer
+        Dim i, j, n, koseNum As Integer
         i = getIndexByName(name)
         If i = 0 Then Return 0
         For j = 0 To intSen(i).GetUpperBound(0)
             n = intSen(i)(j)
             If Not myKoses(n) Is Nothing Then
-                If num = 0 OrElse myKoses(n).tokyu < myKoses(num).tokyu Then num = n
+                If koseNum = 0 OrElse myKoses(n).tokyu < myKoses(koseNum).tokyu Then koseNum = n
             End If
         Next
-        Return num
+        Return koseNum
     End Function
 
     Public Property kisetsuShow() As Boolean
